@@ -596,7 +596,7 @@ Public Class FrmMain
 
     End Sub
     Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FrmUserReg.Show()
+        FrmUserRegWeb.Show()
     End Sub
     Private Sub TreeView_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TreeView.MouseClick
         If TreeView.Nodes.Count = 0 Then Exit Sub

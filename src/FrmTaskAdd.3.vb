@@ -5,9 +5,6 @@ Imports System.Xml
 Partial Public Class FrmTaskAdd
     Inherits System.Windows.Forms.Form
 
-    Private Property UrlTemp As System.Windows.Forms.TextBox
-    Private Property Lv_PageList As System.Windows.Forms.ListView
-
     ''' <summary>
     ''' Fills the form from a task file. Every read is inside one Try, so the first missing node or
     ''' bad value stops loading. Fields after that point keep their earlier contents, and the error

@@ -1,6 +1,9 @@
 Partial Class FrmTaskAdd
     Inherits System.Windows.Forms.Form
 
+    Private Sub InitializeComponent()
+    End Sub
+
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage

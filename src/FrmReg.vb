@@ -1,0 +1,3 @@
+Public Class FrmReg
+    Inherits Form
+End Class
