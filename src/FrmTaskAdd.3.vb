@@ -127,7 +127,7 @@ Partial Public Class FrmTaskAdd
         selectnode = TreeView_ItemPath.SelectedNode
         ' The root node is not a valid target. Selecting it leaves ItemPath and Itemname from the
         ' previous selection.
-        If selectnode.Text = "深维采集" Then
+        If selectnode.Text = "全能采集" Then
             Exit Sub
         End If
         Dim path As String = getPath(selectnode)

@@ -50,10 +50,10 @@ Handles B_Lv_UrlList_U.Click
         Lv_UrlList.Items.Remove(TempItem)
         Lv_UrlList.Items.Insert(TstrIndex - 1, TempItem)
         ' Column 0 of Lv_UrlList holds the row position, so both swapped rows are renumbered.
-        ' Moving row 3 up puts it at index 2 with text "2", and the row it passed drops to index 3
+        ' Moving row 3 up puts it at index 1 with text "2", and the row it passed drops to index 2
         ' with text "3".
-        Lv_UrlList.Items(TstrIndex - 1).Text = TstrIndex - 1
-        Lv_UrlList.Items(TstrIndex).Text = TstrIndex
+        Lv_UrlList.Items(TstrIndex - 1).Text = TstrIndex
+        Lv_UrlList.Items(TstrIndex).Text = TstrIndex + 1
     End Sub
 
     Private Sub B_Lv_UrlList_M_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -66,8 +66,8 @@ Handles B_Lv_UrlList_M.Click
         Dim TempItem As ListViewItem = Lv_UrlList.SelectedItems(0)
         Lv_UrlList.Items.Remove(TempItem)
         Lv_UrlList.Items.Insert(TstrIndex + 1, TempItem)
-        Lv_UrlList.Items(TstrIndex + 1).Text = TstrIndex + 1
-        Lv_UrlList.Items(TstrIndex).Text = TstrIndex
+        Lv_UrlList.Items(TstrIndex + 1).Text = TstrIndex + 2
+        Lv_UrlList.Items(TstrIndex).Text = TstrIndex + 1
     End Sub
 
     Private Sub IfGet_Repeat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -479,8 +479,8 @@ Handles Button_DataSet.Click
         ElseIf Me.SaveSqlServer.Checked = True Then
 
             ' Four parts mean Windows authentication, with the server in part 0 and the database
-            ' in part 2. Five parts add Uid and Pwd in parts 3 and 4. Any other count leaves the
-            ' dialog fields as they were.
+            ' in part 2. Six parts (the last one empty after the trailing ";") add Uid and Pwd in
+            ' parts 3 and 4. Any other count leaves the dialog fields as they were.
             If UBound(tarr) = 3 Then
                 '表示windos用户验证的连接
                 FrmSqlServer.IfWin.Checked = True
@@ -488,7 +488,7 @@ Handles Button_DataSet.Click
                 FrmSqlServer.ServerName.Text = Replace(tarr(0), "Server=", "")
                 FrmSqlServer.DataBaseName.Text = Replace(tarr(2), "Database=", "")
                 FrmSqlServer.DataTableName.Text = Me.SaveDataTableName.Text
-            ElseIf UBound(tarr) = 4 Then
+            ElseIf UBound(tarr) = 5 Then
                 '表示有用户名密码的验证
                 FrmSqlServer.ServerName.Text = Replace(tarr(0), "Server=", "")
                 FrmSqlServer.IfSqlUser.Checked = True
