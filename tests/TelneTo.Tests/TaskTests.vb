@@ -250,7 +250,21 @@ Public Class TaskTests
         f.Button_DataSet.PerformClick()
         Dim sql As FrmSqlServer = TelneTo.My.MyProject.Forms.FrmSqlServer
         Assert.AreEqual({"s", "d", "u", "p"}, {sql.ServerName.Text, sql.DataBaseName.Text, sql.username.Text, sql.password.Text})
+        sql.ServerName.Text = "127.0.0.1"
+        sql.Button4.PerformClick()
+        Assert.AreEqual({"提示: Sql Server链接失败！"}, Shown.ToArray())
         sql.Close()
+        f.TabControl1.SelectedTab = f.TabPage2
+        f.IndexUrl.Text = "http://127.0.0.1/login"
+        f.IfLogin.Checked = True
+        f.SiteLogin.PerformClick()
+        Dim ck As FrmCookie = TelneTo.My.MyProject.Forms.FrmCookie
+        Assert.AreEqual("http://127.0.0.1/login", ck.Url.Text)
+        ' What DocumentCompleted does after a login page; Mono's WebBrowser raises no such event.
+        ck.Txtcookies.Text = "sid=1"
+        ck.Button2.Enabled = True
+        ck.Button2.PerformClick()
+        Assert.AreEqual("sid=1", f.SiteCookies.Text)
         f.TabControl1.SelectedTab = f.TabPage4
         f.TabC_Dh_TQ.SelectedIndex = 2
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.TabC_Dh_TQ, {EventArgs.Empty})
