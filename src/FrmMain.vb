@@ -393,6 +393,7 @@ Public Class FrmMain
         If Task_Hashtable.Count > 0 Then
             If MessageBox.Show("还有任务在运行,强行退出不保存任务进度。", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then
                 e.Cancel = True
+                Exit Sub
             Else
                 Dim oTh As DictionaryEntry
                 For Each oTh In Task_Hashtable

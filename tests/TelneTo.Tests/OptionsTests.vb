@@ -78,11 +78,13 @@ Public Class OptionsTests
         IO.File.Delete(log)
         ResetBoxes()
         main.ToolStripMenuItem_41.PerformClick()
-        WaitFor(Function() IO.File.Exists(log))
+        WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log) <> "")
         Assert.AreEqual("RegExSetup.exe", IO.File.ReadAllText(log).Trim())
-        For Each p As Process In Process.GetProcessesByName("RegExSetup")
-            p.Kill()
-        Next
+        ' Mono runs the tool as "mono <path>"; its command line names the path the code started.
+        Dim started As Process() = Array.FindAll(Process.GetProcesses(), Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso
+            IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(Application.StartupPath & "\RegExSetup.exe"))
+        Assert.AreEqual(1, started.Length)
+        started(0).Kill()
         IO.File.Delete(log)
 
         IO.File.Move(AppPath("GetPageCode.exe"), AppPath("GetPageCode.off"))
@@ -108,5 +110,31 @@ Public Class OptionsTests
         Assert.IsTrue(IO.File.Exists(memo))
         Assert.IsEmpty(Shown)
         IO.File.Delete(memo)
+    End Sub
+
+    <Test>
+    Public Sub CloseWithARunningTaskAsksAndOnlyOkStopsTheTask()
+        Dim task As String = AppPath("TaskList\OptionsExit.xml")
+        IO.File.WriteAllText(task, "<Task><TaskName>OptionsExit</TaskName><TaskState>1</TaskState></Task>")
+        Try
+            Dim main As FrmMain = TelneTo.My.MyProject.Forms.FrmMain
+            Dim splash As FrmWelcome = TelneTo.My.MyProject.Forms.FrmWelcome
+            main.Show()
+            main.Task_Hashtable.Add(task, "OptionsExit")
+            ResetBoxes(DialogResult.Cancel)
+            main.ToolStripButton_5.PerformClick()
+            Assert.AreEqual({"提示: 还有任务在运行,强行退出不保存任务进度。"}, Shown.ToArray())
+            Assert.IsTrue(main.Visible)
+            Assert.IsFalse(splash.IsDisposed)
+            StringAssert.Contains("<TaskState>1<", IO.File.ReadAllText(task))
+
+            ResetBoxes(DialogResult.OK)
+            main.ToolStripButton_5.PerformClick()
+            Assert.AreEqual(1, Shown.Count)
+            Assert.IsTrue(main.IsDisposed)
+            StringAssert.Contains("<TaskState>0<", IO.File.ReadAllText(task))
+        Finally
+            IO.File.Delete(task)
+        End Try
     End Sub
 End Class
