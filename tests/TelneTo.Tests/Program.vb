@@ -11,20 +11,22 @@ Module Program
     Private Class Listener
         Implements ITestListener
         Public Passed, Failed As Integer
+        ' NUnit captures Console while a test runs; results go to the console the run began with.
+        Public Out As IO.TextWriter = Console.Out
         Public Sub TestStarted(test As ITest) Implements ITestListener.TestStarted
         End Sub
         Public Sub TestFinished(result As ITestResult) Implements ITestListener.TestFinished
             If result.HasChildren Then Return
             If result.ResultState.Status = TestStatus.Passed Then
                 Passed += 1
-                Console.WriteLine("ok   " & result.FullName)
+                Out.WriteLine("ok   " & result.FullName)
             Else
                 Failed += 1
-                Console.WriteLine("FAIL " & result.FullName & vbLf & result.Message & vbLf & result.StackTrace)
+                Out.WriteLine("FAIL " & result.FullName & vbLf & result.Message & vbLf & result.StackTrace)
             End If
         End Sub
         Public Sub TestOutput(output As TestOutput) Implements ITestListener.TestOutput
-            Console.Write(output.Text)
+            Out.Write(output.Text)
         End Sub
         Public Sub SendMessage(message As TestMessage) Implements ITestListener.SendMessage
         End Sub
