@@ -668,7 +668,74 @@ Public Class FrmMain
         FrmTime.Owner = Me
     End Sub
 
+    Private Sub ToolStripMenuItem_42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_42.Click
+        If ListView_Task.SelectedItems.Count = 0 Then Exit Sub
+        FrmTime.Show()
+        FrmTime.Owner = Me
+        ' The row's key is the task file path, so a task is listed once.
+        Dim tempString2 As String = ListView_Task.SelectedItems(0).Tag
+        If Not FrmTime.ListView1.Items.ContainsKey(tempString2) Then FrmTime.ListView1.Items.Add(tempString2, ListView_Task.SelectedItems(0).Text, 5).Tag = tempString2
+    End Sub
+    ''' <summary>
+    ''' How many of the listed tasks the timer has started. FrmTime's OK sets it back to 0.
+    ''' </summary>
+    Public TimeTaskNum As Integer
+    ''' <summary>
+    ''' Once the day and time saved in TaskTimesXMLPath are reached, starts the listed tasks through
+    ''' StartGet: all at once, or with IFReturn one at a time, each after the last started one has
+    ''' left Task_Hashtable. Stops when all are started; with IfShowDown, first waits for all to
+    ''' end and then asks Windows' shutdown.exe to shut down.
+    ''' </summary>
     Private Sub Timer_TaskTime_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer_TaskTime.Tick
-
+        Try
+            Dim XmlDoc As New Xml.XmlDocument
+            XmlDoc.Load(TaskTimesXMLPath)
+            Dim Root As Xml.XmlNode = XmlDoc.SelectSingleNode("Root")
+            Dim Tasks As Xml.XmlNodeList = Root.SelectNodes("Task")
+            If Not CBool(Root("TimesRun").InnerText) Then Exit Sub
+            If Now < CDate(Root("DateTime_Day").InnerText).AddHours(Root("DateTime_Hours").InnerText).AddMinutes(Root("DateTime_Minutes").InnerText).AddSeconds(Root("DateTime_Seconds").InnerText) Then Exit Sub
+            If CBool(Root("IFReturn").InnerText) And TimeTaskNum > 0 Then
+                If Task_Hashtable.ContainsKey(Tasks(TimeTaskNum - 1)("TaskFilePath").InnerText) Then Exit Sub '逐一运行：上一个任务还在运行
+            End If
+            ' The count goes up before the start, so a tick during a message box StartGet shows
+            ' doesn't start the same task again.
+            Do While TimeTaskNum < Tasks.Count
+                TimeTaskNum += 1
+                TimeStartGet(Tasks(TimeTaskNum - 1)("TaskName").InnerText, Tasks(TimeTaskNum - 1)("TaskFilePath").InnerText)
+                If CBool(Root("IFReturn").InnerText) Then Exit Do
+            Loop
+            If TimeTaskNum < Tasks.Count Then Exit Sub
+            If CBool(Root("IfShowDown").InnerText) Then
+                Dim Node As Xml.XmlNode
+                For Each Node In Tasks
+                    If Task_Hashtable.ContainsKey(Node("TaskFilePath").InnerText) Then Exit Sub
+                Next
+                Timer_TaskTime.Enabled = False
+                Process.Start("shutdown.exe", "-s -t 0") '完成所有任务后自动关机
+            End If
+            Timer_TaskTime.Enabled = False
+        Catch Exp As Exception
+            Timer_TaskTime.Enabled = False
+            MessageBox.Show(Exp.Message, "任务定时器出错", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+    ''' <summary>
+    ''' Selects the task's row, loading it from its file when the list doesn't show it (a bare row
+    ''' when the file can't be read, so StartGet says it is missing), and starts it as a user does.
+    ''' </summary>
+    Private Sub TimeStartGet(ByVal TaskName As String, ByVal TaskPath As String)
+        Dim tempItem As ListViewItem = Nothing, Item As ListViewItem
+        For Each Item In ListView_Task.Items
+            If Item.Tag = TaskPath Then tempItem = Item
+        Next
+        If tempItem Is Nothing Then
+            Dim i As Integer = ListView_Task.Items.Count
+            ReadXml(TaskPath, "")
+            If ListView_Task.Items.Count = i Then ListView_Task.Items.Add(TaskName, 0).Tag = TaskPath
+            tempItem = ListView_Task.Items(i)
+        End If
+        ListView_Task.SelectedItems.Clear()
+        tempItem.Selected = True
+        StartGet()
     End Sub
 End Class

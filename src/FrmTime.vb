@@ -4,6 +4,22 @@ Public Class FrmTime
 
     Private Sub FrmTime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.ListView1.SmallImageList = FrmMain.Img_ListView
+        ' Shows the saved schedule, so that saving again keeps it. Parts the file lacks keep the
+        ' designer's values.
+        On Error Resume Next
+        Dim XmlDoc As New XmlDocument
+        XmlDoc.Load(TaskTimesXMLPath)
+        Dim Node As XmlNode
+        For Each Node In XmlDoc.SelectNodes("Root/Task")
+            Me.ListView1.Items.Add(Node("TaskFilePath").InnerText, Node("TaskName").InnerText, 5).Tag = Node("TaskFilePath").InnerText
+        Next
+        TimesRun.Checked = XmlDoc.SelectSingleNode("Root/TimesRun").InnerText
+        IFReturn.Checked = XmlDoc.SelectSingleNode("Root/IFReturn").InnerText
+        IfShowDown.Checked = XmlDoc.SelectSingleNode("Root/IfShowDown").InnerText
+        DateTime_Day.Value = XmlDoc.SelectSingleNode("Root/DateTime_Day").InnerText
+        DateTime_Hours.Value = XmlDoc.SelectSingleNode("Root/DateTime_Hours").InnerText
+        DateTime_Minutes.Value = XmlDoc.SelectSingleNode("Root/DateTime_Minutes").InnerText
+        DateTime_Seconds.Value = XmlDoc.SelectSingleNode("Root/DateTime_Seconds").InnerText
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -11,7 +27,9 @@ Public Class FrmTime
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-
+        SaveToXML()
+        FrmMain.TimeTaskNum = 0
+        FrmMain.Timer_TaskTime.Enabled = CheckBox1.Checked '确定保存后立即启动定时器
     End Sub
 
     ''' <summary>
