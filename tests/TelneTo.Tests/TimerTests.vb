@@ -70,6 +70,7 @@ Public Class TimerTests
             If Main.Task_Hashtable.ContainsKey(path) Then StopTask(path)
         Next
         Release.Set()
+        Pump(1) ' lets stopped runs take their held page and end before their files go
         Server.Close()
         For Each tp As TabPage In Main.TabControl.TabPages.Cast(Of TabPage).ToArray()
             If tp.Tag = PathA Or tp.Tag = PathB Then
@@ -174,8 +175,11 @@ Public Class TimerTests
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "timer-shutdown-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
         IO.File.Copy(AppPath("RegExSetup.exe"), IO.Path.Combine(dir, "shutdown.exe"))
-        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        ' First on PATH, and the current folder too: Mono runs a .NET program found on PATH again by
+        ' its bare name, and Windows looks in the current folder before its own.
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH"), oldDir As String = Environment.CurrentDirectory
         Environment.SetEnvironmentVariable("PATH", dir & IO.Path.PathSeparator & oldPath)
+        Environment.CurrentDirectory = dir
         Dim log As String = IO.Path.Combine(dir, "ToolStandIn.log")
         Try
             Schedule(Now.AddMinutes(-1), True, True, True, PathA, PathB)
@@ -189,11 +193,12 @@ Public Class TimerTests
             Pump(1.5)
             Assert.IsFalse(IO.File.Exists(log), "no shutdown while the last goes on")
             StopTask(PathB)
-            WaitFor(Function() IO.File.Exists(log) AndAlso Not Main.Timer_TaskTime.Enabled)
-            StringAssert.Contains("shutdown.exe -s -t 0", IO.File.ReadAllText(log))
+            WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log).Contains("shutdown.exe -s -t 0"))
+            Assert.IsFalse(Main.Timer_TaskTime.Enabled)
             Assert.IsEmpty(Shown)
         Finally
             Environment.SetEnvironmentVariable("PATH", oldPath)
+            Environment.CurrentDirectory = oldDir
             IO.Directory.Delete(dir, True)
         End Try
     End Sub
