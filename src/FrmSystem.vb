@@ -46,7 +46,7 @@ Public Class FrmSystem
             xmlData.Item("Configuration").Item("txtProxyPort").InnerText = Sys_txtProxyPort.Text
             xmlData.Item("Configuration").Item("Test_Url").InnerText = Sys_Test_Url.Text
             xmlData.Item("Configuration").Item("Reptile_Name").InnerText = Sys_Reptile_Name.Text
-            xmlData.Item("Configuration").Item("Reptile_Name").InnerText = IfSaveUserLog.Checked
+            xmlData.Item("Configuration").Item("IfSaveUserLog").InnerText = IfSaveUserLog.Checked
             xmlData.Save(Application.StartupPath & "\Config.xml") '保存配置
             xmlData = Nothing
             ' The form closes before the reload and the registry step, so an error there is
@@ -91,6 +91,7 @@ Public Class FrmSystem
 
         Sys_Test_Url.Text = Test_Url
         Sys_Reptile_Name.Text = Reptile_Name
+        IfSaveUserLog.Checked = Mod_File.IfSaveUserLog
     End Sub
 
     Private Sub IfWinRum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfWinRum.CheckedChanged

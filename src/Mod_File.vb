@@ -23,7 +23,7 @@ Module Mod_File
     Public folder As Folder
     Public files As Files
     Public file As File
-    Public LogTxtPath As String
+    Public LogTxtPath As String = Application.StartupPath + "\UserLog.txt"
     Public txtProxyAddress As String
     Public txtUserName As String
     Public txtPassword As String
@@ -89,6 +89,8 @@ Module Mod_File
             txtDomain = Xml.getXmlNodeText("Configuration", "txtDomain")
             Test_Url = Xml.getXmlNodeText("Configuration", "Test_Url")
             Reptile_Name = Xml.getXmlNodeText("Configuration", "Reptile_Name")
+            IfSaveUserLog = Xml.getXmlNodeText("Configuration", "IfSaveUserLog")
+            Sum_ServerUrl = Xml.getXmlNodeText("Configuration", "Sum_ServerUrl")
         Catch
             MessageBox.Show("缺少必要文件,请重新安装软件！", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
