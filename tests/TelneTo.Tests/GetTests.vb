@@ -18,6 +18,7 @@ Public Class GetTests
     Private Shared DelayMs As Integer
     Private Main As FrmMain
     Private Saved() As Object
+    Private ShownHere As Boolean
 
     Private Const TaskFields = "TaskName=|IndexUrl=|TaskRemark=|ItemName=GetTest|IfGetCharset=True|SiteCharset=Default|IfLogin=False|SiteCookies=|ThreeNum=1|GetPauseNum=0|PauseTimes=0|IfWriteTaskLog=False|TaskLogSavePath=|IfShowTaskLogList=True|IfShowTaskUrlList=True|IfShowTaskDownFileList=True|TaskState=0|InfoNum=0|WebPageNum=0|TaskPercent=0|RunTime=00:00:00|IfSaveInfoUrl=False|IfSaveInfoHtmlCode=False|IfSaveGetTime=False|IfSaveEmail=False|IfSaveImages=False|IfSaveFlash=False"
     Private Const SaveFields = "IfSaveTempData=True|IfSaveDataBase=False|SaveAccess=False|SaveSqlServer=False|SaveMySql=False|SaveOracle=False|DataSource=|IfSqlSentence=False|SaveDataTableName=|IfLoseError=False|IfDelTempData=False|SaveDateNum=0"
@@ -41,7 +42,8 @@ Public Class GetTests
         Saved = {HttpTimeout, TautologyNum, ReWebNum, RuningTaskNum, Reptile_Name}
         HttpTimeout = 3000 : TautologyNum = 0 : ReWebNum = 10 : RuningTaskNum = 0 : Reptile_Name = "TelneToTest"
         Main = TelneTo.My.MyProject.Forms.FrmMain
-        If Not Main.Visible Then Main.Show()
+        ShownHere = Not Main.Visible
+        If ShownHere Then Main.Show()
         IO.Directory.CreateDirectory(AppPath("TaskList\GetTest"))
         IO.Directory.CreateDirectory(AppPath("Data"))
     End Sub
@@ -51,9 +53,10 @@ Public Class GetTests
         Listener.Stop()
         HttpTimeout = Saved(0) : TautologyNum = Saved(1) : ReWebNum = Saved(2) : RuningTaskNum = Saved(3) : Reptile_Name = Saved(4)
         For Each tp As TabPage In Main.TabControl.TabPages.Cast(Of TabPage).ToArray
-            If CStr(tp.Tag).Contains("GetTest") Then Main.TabControl.TabPages.Remove(tp)
+            If (tp.Tag & "").Contains("GetTest") Then Main.TabControl.TabPages.Remove(tp)
         Next
         Main.ListView_Task.Items.Clear()
+        If ShownHere Then Main.Hide()
         IO.Directory.Delete(AppPath("TaskList\GetTest"), True)
         For Each f As String In IO.Directory.GetFiles(AppPath("Data"), "gt_*")
             IO.File.Delete(f)
