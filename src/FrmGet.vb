@@ -435,6 +435,8 @@ Public Class FrmGet
         Do While i >= 0
             Dim j As Integer = Src.IndexOf(Right, i + Left.Length, StringComparison.Ordinal)
             If j < 0 Then Exit Do
+            ' The pair is the right marker and the left one nearest before it.
+            i = Src.LastIndexOf(Left, j - 1, StringComparison.Ordinal)
             L.Add(Src.Substring(i + Left.Length, j - i - Left.Length))
             i = Src.IndexOf(Left, j + Right.Length, StringComparison.Ordinal)
         Loop

@@ -260,7 +260,7 @@ Public Class GetTests
     <Test>
     Public Sub NextPagesAreFollowedUpToTheirCap()
         For i As Integer = 1 To 4
-            Page("l" & i & ".htm", Links("a" & i & ".htm") & "<a href=""l" & (i + 1) & ".htm"">下一页</a>")
+            Page("l" & i & ".htm", Links("a" & i & ".htm") & "<a href=""l1.htm"">首页</a><a href=""l" & (i + 1) & ".htm"">下一页</a>")
             Article("a" & i & ".htm", "t" & i)
         Next
         WriteTask("gt_next", "", "", {"UrlTemp={site}l1.htm"},
