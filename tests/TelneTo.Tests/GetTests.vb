@@ -84,7 +84,7 @@ Public Class GetTests
                 Sub()
                     Dim path As String = c.Request.Url.PathAndQuery.TrimStart("/"c)
                     Requests.Enqueue(path)
-                    Agents.Enqueue(c.Request.UserAgent)
+                    Agents.Enqueue(c.Request.UserAgent & "|" & c.Request.Headers("Cookie"))
                     If DelayMs > 0 And path.StartsWith("a") Then Threading.Thread.Sleep(DelayMs)
                     Dim body() As Byte = Nothing
                     If Pages.TryGetValue(path, body) Then
@@ -193,7 +193,7 @@ Public Class GetTests
         Article("a1.htm", "第一篇", True, "<div id=c><p>正文<b>一</b></p></div>")
         Article("sub/a2.htm", "第二篇", True, "<div id=c>正文二</div>")
         Article("a3.htm", "第三篇", False, "<div id=c>正文三</div>")
-        WriteTask("gt_main", "IfSaveInfoUrl=True", "", {"UrlTemp={site}l{page}.htm|StartID=1|OVerID=2"},
+        WriteTask("gt_main", "IfSaveInfoUrl=True|IfLogin=True|SiteCookies=sid=7", "", {"UrlTemp={site}l{page}.htm|StartID=1|OVerID=2"},
                   {ListRow, "PageName=文章"}, {TitleRow, "InfoName=内容|Info_Flag_L=<div id=c>|Info_Flag_R=</div>|IfDelHtml=True"})
         Dim g As FrmGet = Start("gt_main")
         Dim recs = Records("gt_main")
@@ -208,7 +208,7 @@ Public Class GetTests
         Assert.AreEqual({"3", "5"}, {row.SubItems(2).Text, row.SubItems(3).Text})
         Assert.AreEqual({"3", "5"}, {g.L_InfoNum.Text, g.L_WebPageNum.Text})
         Assert.AreEqual(5, g.ListView_Url.Items.Count)
-        Assert.IsTrue(Agents.All(Function(a) a = "TelneToTest"))
+        Assert.IsTrue(Agents.All(Function(a) a = "TelneToTest|sid=7"))
         Assert.IsEmpty(Shown)
     End Sub
 
@@ -309,7 +309,7 @@ Public Class GetTests
     End Sub
 
     <Test>
-    Public Sub PauseHoldsTheRunStartGoesOnAndStopEndsIt()
+    Public Sub PauseHoldsTheRunStartGoesOnStopEndsItAndTheTaskLimitWaits()
         For i As Integer = 1 To 20 : Article("a" & i & ".htm", "t" & i) : Next
         DelayMs = 150
         WriteTask("gt_pause", "", "", {"UrlTemp={site}a{page}.htm|StartID=1|OVerID=20"}, {}, {TitleRow})
@@ -327,9 +327,17 @@ Public Class GetTests
         Main.ToolStripButton_1.PerformClick()
         WaitFor(Function() Requests.Count >= held + 2)
         Assert.AreEqual(1, Main.TabControl.TabPages.Cast(Of TabPage).Count(Function(t) t.Tag = row.Tag))
+        RuningTaskNum = 1
+        Article("w.htm", "w")
+        WriteTask("gt_wait", "", "", {"UrlTemp={site}w.htm"}, {}, {TitleRow})
+        Dim w As FrmGet = Start("gt_wait", False)
+        WaitFor(Function() w.L_State.Text = "等待中")
         SelectRow("gt_pause")
         Main.ToolStripButton_3.PerformClick()
         WaitFor(Function() g.L_State.Text = "停止")
+        WaitFor(Function() w.L_State.Text = "完成")
+        RuningTaskNum = 0
+        Assert.AreEqual("w.htm", Requests.Last)
         Assert.AreEqual("0", TaskValue("gt_pause", "TaskState"))
         Dim n As Integer = Records("gt_pause").Count
         Assert.That(n, [Is].InRange(held, 19))
