@@ -178,7 +178,6 @@ Partial Class FrmGet
         Me.ListBox_Log.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ListBox_Log.FormattingEnabled = True
         Me.ListBox_Log.HorizontalScrollbar = True
-        Me.ListBox_Log.ItemHeight = 12
         Me.ListBox_Log.Location = New System.Drawing.Point(0, 0)
         Me.ListBox_Log.Name = "ListBox_Log"
         Me.ListBox_Log.Size = New System.Drawing.Size(552, 186)

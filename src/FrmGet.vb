@@ -280,7 +280,11 @@ Public Class FrmGet
                                     Do
                                         Dim i As Integer = Interlocked.Increment(Index)
                                         If i >= Urls.Count OrElse Not CheckGo() Then Exit Do
-                                        DoUrl(Urls(i), Row, Found)
+                                        Try
+                                            DoUrl(Urls(i), Row, Found)
+                                        Catch ex As Exception
+                                            Log("网址处理出错：" & Urls(i) & " " & ex.Message)
+                                        End Try
                                     Loop
                                 End Sub)
             w.IsBackground = True
