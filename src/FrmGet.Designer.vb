@@ -161,7 +161,6 @@ Partial Class FrmGet
         Me.TabControl1.SelectedIndex = 0
         Me.TabControl1.Size = New System.Drawing.Size(560, 212)
         Me.TabControl1.TabIndex = 1
-        Me.TabControl1.TabStop = False
         '
         'TabPage_Log
         '
@@ -182,7 +181,6 @@ Partial Class FrmGet
         Me.ListBox_Log.Name = "ListBox_Log"
         Me.ListBox_Log.Size = New System.Drawing.Size(552, 186)
         Me.ListBox_Log.TabIndex = 0
-        Me.ListBox_Log.TabStop = False
         '
         'TabPage_Url
         '
@@ -203,7 +201,6 @@ Partial Class FrmGet
         Me.ListView_Url.Name = "ListView_Url"
         Me.ListView_Url.Size = New System.Drawing.Size(552, 186)
         Me.ListView_Url.TabIndex = 0
-        Me.ListView_Url.TabStop = False
         Me.ListView_Url.UseCompatibleStateImageBehavior = False
         Me.ListView_Url.View = System.Windows.Forms.View.Details
         '
@@ -236,7 +233,6 @@ Partial Class FrmGet
         Me.ListView_DownFile.Name = "ListView_DownFile"
         Me.ListView_DownFile.Size = New System.Drawing.Size(552, 186)
         Me.ListView_DownFile.TabIndex = 0
-        Me.ListView_DownFile.TabStop = False
         Me.ListView_DownFile.UseCompatibleStateImageBehavior = False
         Me.ListView_DownFile.View = System.Windows.Forms.View.Details
         '

@@ -74,6 +74,7 @@ Public Class FrmGet
         If Not IsOn(TaskInfo, "IfShowTaskDownFileList") Then TabControl1.TabPages.Remove(TabPage_DownFile)
         DataPath = Application.StartupPath & "\Data\" & T_TaskName & ".xml"
         UrlMemoryPath = Application.StartupPath & "\Data\" & T_TaskName & "_Url.txt"
+        AddHandler Main.TabControl.ControlRemoved, AddressOf TabControl_ControlRemoved
         Timer1.Start()
         T = New Thread(AddressOf RunTask)
         T.IsBackground = True
@@ -770,6 +771,16 @@ Public Class FrmGet
     Private Sub ShowDownFile(ByVal SavePath As String, ByVal Url As String)
         If Not IsOn(TaskInfo, "IfShowTaskDownFileList") Then Exit Sub
         Ui(Sub() ListView_DownFile.Items.Add(SavePath).SubItems.Add(Url))
+    End Sub
+
+    ''' <summary>
+    ''' Mono's TabControl, losing its selected page while the focus is inside it, reads the old
+    ''' index and fails; so the focus goes back to the task list before this tab leaves.
+    ''' </summary>
+    Private Sub TabControl_ControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs)
+        If e.Control IsNot Parent Then Exit Sub
+        RemoveHandler Main.TabControl.ControlRemoved, AddressOf TabControl_ControlRemoved
+        If ContainsFocus Then Main.ListView_Task.Focus()
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -187,7 +187,7 @@ Public Class GetTests
     End Function
 
     <Test>
-    Public Sub RunFromMainWindowToDoneKeepsOneRecordPerArticle()
+    Public Sub RunFromMainWindowToDoneKeepsOneRecordPerArticleAndItsTabCloses()
         Page("l1.htm", "<ul>" & Links("a1.htm", "/sub/a2.htm") & "</ul>", True)
         Page("l2.htm", Links("a3.htm"))
         Article("a1.htm", "第一篇", True, "<div id=c><p>正文<b>一</b></p></div>")
@@ -209,6 +209,11 @@ Public Class GetTests
         Assert.AreEqual({"3", "5"}, {g.L_InfoNum.Text, g.L_WebPageNum.Text})
         Assert.AreEqual(5, g.ListView_Url.Items.Count)
         Assert.IsTrue(Agents.All(Function(a) a = "TelneToTest|sid=7"))
+        Dim tab As TabPage = g.Parent
+        Main.TabControl.SelectedTab = tab
+        g.ListBox_Log.Focus()
+        Main.ToolStripMenuItem_34.PerformClick()
+        Assert.IsFalse(Main.IsDisposed Or Main.TabControl.TabPages.Contains(tab))
         Assert.IsEmpty(Shown)
     End Sub
 
