@@ -41,6 +41,9 @@ Public Class FrmGet
     Private Records As New List(Of List(Of String()))
     Private KeptValues As New Hashtable
     Private UrlMemory As New Hashtable, Remembered As New Hashtable
+    ''' <summary>A picture's address (group 1) and a Flash file's address, for records and downloads.</summary>
+    Private Const ImgPattern As String = "<img[^>]*?src\s*=\s*[""']?([^""'\s>]+)"
+    Private Const SwfPattern As String = "[^""'\s<>=]+\.swf"
 
     ''' <summary>
     ''' Reads the task file on the UI thread, sets up the tab and starts the work thread.
@@ -221,11 +224,9 @@ Public Class FrmGet
         Catch ex As Exception
             Log("保存数据出错：" & ex.Message)
         End Try
-        SyncLock Runs
-            If HasSlot Then RunSlots -= 1 : HasSlot = False
-        End SyncLock
         Dim Owner As Boolean
         SyncLock Runs
+            If HasSlot Then RunSlots -= 1 : HasSlot = False
             Owner = Runs(T_FilePathName) Is Me
             If Owner Then Runs.Remove(T_FilePathName)
         End SyncLock
@@ -499,8 +500,8 @@ Public Class FrmGet
         If IsOn(TaskInfo, "IfSaveInfoHtmlCode") Then Rec.Add(New String() {"InfoHtmlCode", Code})
         If IsOn(TaskInfo, "IfSaveGetTime") Then Rec.Add(New String() {"GetTime", Format(Now, "yyyy-MM-dd HH:mm:ss")})
         If IsOn(TaskInfo, "IfSaveEmail") Then Rec.Add(New String() {"Email", Found(Code, "[\w.+-]+@[\w-]+(\.[\w-]+)+", 0)})
-        If IsOn(TaskInfo, "IfSaveImages") Then Rec.Add(New String() {"Images", Found(Code, "<img[^>]*?src\s*=\s*[""']?([^""'\s>]+)", 1)})
-        If IsOn(TaskInfo, "IfSaveFlash") Then Rec.Add(New String() {"Flash", Found(Code, "[^""'\s<>=]+\.swf", 0)})
+        If IsOn(TaskInfo, "IfSaveImages") Then Rec.Add(New String() {"Images", Found(Code, ImgPattern, 1)})
+        If IsOn(TaskInfo, "IfSaveFlash") Then Rec.Add(New String() {"Flash", Found(Code, SwfPattern, 0)})
         SyncLock Locker
             For Each nv As String() In Rec
                 If RepeatNames.Contains(nv(0)) AndAlso KeptValues.ContainsKey(nv(0)) AndAlso CType(KeptValues(nv(0)), Hashtable).ContainsKey(nv(1)) Then
@@ -532,12 +533,12 @@ Public Class FrmGet
     Private Function DownFiles(ByVal Value As String, ByVal PageUrl As String, ByVal f As Hashtable) As String
         Dim Addrs As New List(Of String)
         If IsOn(f, "IfDownPic") Then
-            For Each m As Match In Regex.Matches(Value, "<img[^>]*?src\s*=\s*[""']?([^""'\s>]+)", RegexOptions.IgnoreCase)
+            For Each m As Match In Regex.Matches(Value, ImgPattern, RegexOptions.IgnoreCase)
                 If Not Addrs.Contains(m.Groups(1).Value) Then Addrs.Add(m.Groups(1).Value)
             Next
         End If
         If IsOn(f, "IfDownFlash") Then
-            For Each m As Match In Regex.Matches(Value, "[^""'\s<>=]+\.swf", RegexOptions.IgnoreCase)
+            For Each m As Match In Regex.Matches(Value, SwfPattern, RegexOptions.IgnoreCase)
                 If Not Addrs.Contains(m.Value) Then Addrs.Add(m.Value)
             Next
         End If
