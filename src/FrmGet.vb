@@ -305,14 +305,6 @@ Public Class FrmGet
     Private Sub DoUrl(ByVal Url As String, ByVal Row As Hashtable, ByVal Found As List(Of String))
         Dim NextNum As Integer = 0
         Do
-            If IsRepeat(Url, Row) Then
-                SyncLock Locker
-                    UrlDone += 1
-                End SyncLock
-                ShowUrl(Url, "重复")
-                ShowCounts(False)
-                Exit Do
-            End If
             Dim Code As String = Fetch(Url)
             If Code Is Nothing Then Exit Do
             If V(Row, "PageType") = "导航页" Then
@@ -320,8 +312,13 @@ Public Class FrmGet
                 If IsOn(Row, "IfGetBound") Then Src = Sfl.GetContent(Code, V(Row, "GetBound_L"), V(Row, "GetBound_R"), 0)
                 For Each u As String In CutUrls(Src, Url, V(Row, "NextPageUrlFlag"), IsOn(Row, "IfUrlRex"))
                     If V(Row, "FilterCode") <> "" AndAlso u.Contains(V(Row, "FilterCode")) Then Continue For
+                    Dim Link As String = DoReplace(u, V(Row, "UrlReplace"))
+                    If IsRepeat(Link, Row) Then
+                        ShowUrl(Link, "重复")
+                        Continue For
+                    End If
                     SyncLock Locker
-                        Found.Add(DoReplace(u, V(Row, "UrlReplace")))
+                        Found.Add(Link)
                         UrlFound += 1
                     End SyncLock
                 Next
@@ -342,7 +339,7 @@ Public Class FrmGet
     End Sub
 
     ''' <summary>
-    ''' With IFUrlRepeat, True for a URL this task collected before (this run or in its URL
+    ''' With a 导航页 row's IFUrlRepeat, True for a URL it found that this task collected before (this run or in its URL
     ''' file), unless IfGet_Repeat and the URL contains Repeat_Flag. A new URL is claimed here.
     ''' </summary>
     Private Function IsRepeat(ByVal Url As String, ByVal Row As Hashtable) As Boolean

@@ -247,19 +247,20 @@ Public Class GetTests
 
     <Test>
     Public Sub UrlRepeatsAreSkippedAcrossTwoRunsButRepeatFlagRefetches()
-        Page("l.htm", Links("a1.htm", "a2.htm", "a1.htm"))
-        Article("a1.htm", "t1") : Article("a2.htm", "t2")
-        Dim rows = {ListRow & "|IFUrlRepeat=True|IfGet_Repeat=True|Repeat_Flag=l.htm", "PageName=文章|IFUrlRepeat=True"}
-        WriteTask("gt_rep", "", "", {"UrlTemp={site}l.htm"}, rows, {TitleRow})
+        Page("l1.htm", Links("a1.htm", "a2.htm", "hot.htm"))
+        Page("l2.htm", Links("a1.htm"))
+        Article("a1.htm", "t1") : Article("a2.htm", "t2") : Article("hot.htm", "hot")
+        Dim rows = {ListRow & "|IFUrlRepeat=True|IfGet_Repeat=True|Repeat_Flag=hot", "PageName=文章"}
+        WriteTask("gt_rep", "", "", {"UrlTemp={site}l{page}.htm|StartID=1|OVerID=2"}, rows, {TitleRow})
         Start("gt_rep")
-        Assert.AreEqual({"l.htm", "a1.htm", "a2.htm"}, Requests.ToArray)
+        Assert.AreEqual({"l1.htm", "l2.htm", "a1.htm", "a2.htm", "hot.htm"}, Requests.ToArray)
         While Requests.TryDequeue(Nothing) : End While
-        Page("l.htm", Links("a1.htm", "a2.htm", "a3.htm"))
+        Page("l1.htm", Links("a1.htm", "a2.htm", "hot.htm", "a3.htm"))
         Article("a3.htm", "t3")
         Start("gt_rep")
-        Assert.AreEqual({"l.htm", "a3.htm"}, Requests.ToArray)
-        Assert.AreEqual({"t1", "t2", "t3"}, Records("gt_rep").Select(Function(r) r("title")).ToArray)
-        Assert.AreEqual("1", TaskValue("gt_rep", "InfoNum"))
+        Assert.AreEqual({"l1.htm", "l2.htm", "hot.htm", "a3.htm"}, Requests.ToArray)
+        Assert.AreEqual({"t1", "t2", "hot", "hot", "t3"}, Records("gt_rep").Select(Function(r) r("title")).ToArray)
+        Assert.AreEqual("2", TaskValue("gt_rep", "InfoNum"))
     End Sub
 
     <Test>
