@@ -12,6 +12,12 @@ Public Class Class_Regedit
         End Using
     End Sub
 
+    Public Function ReadReg(ByVal Name As String) As Boolean
+        Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(RunKey)
+            Return key IsNot Nothing AndAlso key.GetValue(Name) IsNot Nothing
+        End Using
+    End Function
+
     Public Sub DelectReg(ByVal Name As String)
         Using key As RegistryKey = Registry.CurrentUser.CreateSubKey(RunKey)
             key.DeleteValue(Name, False)

@@ -122,6 +122,7 @@ Public Class FrmMain
                     ' DeleteFolder removes the folder with every subfolder and task file in it, so
                     ' the prompt warns about all of them.
                     fso.DeleteFolder(tempPath)
+                    TreeView.SelectedNode = tempNode.Parent
                     tempNode.Remove()
                 End If
             End If
@@ -401,6 +402,7 @@ Public Class FrmMain
                 Next
             End If
         End If
+        Notifyicon.Visible = False
         FrmWelcome.Close()
     End Sub
     Private Sub FrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -467,6 +469,15 @@ Public Class FrmMain
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_32.Click
         Me.Hide()
         Notifyicon.Visible = True
+    End Sub
+    ''' <summary>
+    ''' With SoftIcoTrue, minimizing hides the window to the tray as 隐藏界面 does.
+    ''' </summary>
+    Private Sub FrmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If SoftIcoTrue AndAlso Me.WindowState = FormWindowState.Minimized Then
+            Me.Hide()
+            Notifyicon.Visible = True
+        End If
     End Sub
     Private Sub ToolStripMenuItem_29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_29.Click
         Me.WindowState = FormWindowState.Maximized

@@ -92,6 +92,20 @@ Public Class FrmSystem
         Sys_Test_Url.Text = Test_Url
         Sys_Reptile_Name.Text = Reptile_Name
         IfSaveUserLog.Checked = Mod_File.IfSaveUserLog
+        IfWinRum.Checked = New Class_Regedit().ReadReg("Norrivel")
+    End Sub
+
+    ''' <summary>
+    ''' Fetches the test page through the proxy as it stands in the dialog.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim Sfl As New SumFunctionLibrary
+        If Sfl.GetPageCode(Sys_Test_Url.Text, "Default", "", Sys_HttpTimeout.Value * 1000, True, Sys_txtProxyAddress.Text, Val(Sys_txtProxyPort.Text),
+                           Sys_txtUserName.Text, Sys_txtPassword.Text, Sys_txtDomain.Text) <> "" Then
+            MessageBox.Show("代理服务器连接成功", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            MessageBox.Show("代理服务器连接失败", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
     End Sub
 
     Private Sub IfWinRum_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfWinRum.CheckedChanged

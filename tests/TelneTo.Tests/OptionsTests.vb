@@ -59,7 +59,7 @@ Public Class OptionsTests
             sys = TelneTo.My.MyProject.Forms.FrmSystem
             sys.Show()
             Assert.AreEqual({45D, 5D, 20D, 2D}, {sys.Sys_HttpTimeout.Value, sys.Sys_TautologyNum.Value, sys.Sys_ReWebNum.Value, sys.Sys_RuningTaskNum.Value})
-            Assert.IsTrue(sys.Sys_SoftIcoTrue.Checked And sys.Sys_chkUseProxy.Checked)
+            Assert.IsTrue(sys.Sys_SoftIcoTrue.Checked And sys.Sys_chkUseProxy.Checked And sys.IfWinRum.Checked)
             Assert.AreEqual("127.0.0.1|3128|u1", String.Join("|", sys.Sys_txtProxyAddress.Text, sys.Sys_txtProxyPort.Text, sys.Sys_txtUserName.Text))
             sys.IfWinRum.Checked = False
             PressOk(sys)
@@ -68,6 +68,68 @@ Public Class OptionsTests
             IO.File.WriteAllText(AppPath("Config.xml"), saved)
             Mod_File.LoadConfig()
             TelneTo.My.MyProject.Forms.FrmMain.Notifyicon.Visible = False
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ProxyTestFetchesTheTestPageThroughTheDialogsProxy()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim proxy As New Net.HttpListener
+        proxy.Prefixes.Add("http://+:" & port & "/")
+        proxy.Start()
+        Dim asked As String = Nothing
+        Dim t As New Threading.Thread(Sub()
+                                          Dim c As Net.HttpListenerContext = proxy.GetContext()
+                                          asked = c.Request.RawUrl
+                                          Dim body() As Byte = Text.Encoding.UTF8.GetBytes("<html>ok</html>")
+                                          c.Response.OutputStream.Write(body, 0, body.Length)
+                                          c.Response.Close()
+                                      End Sub) With {.IsBackground = True}
+        t.Start()
+        Dim sys As FrmSystem = TelneTo.My.MyProject.Forms.FrmSystem
+        Try
+            sys.Show()
+            sys.Sys_chkUseProxy.Checked = True
+            sys.Sys_txtProxyAddress.Text = "127.0.0.1"
+            sys.Sys_txtProxyPort.Text = port
+            sys.Sys_Test_Url.Text = "http://proxied.example/test.htm"
+            sys.TabControl1.SelectedTab = sys.TabPage2
+            ResetBoxes()
+            sys.Button3.PerformClick()
+            Assert.AreEqual("http://proxied.example/test.htm", asked)
+            proxy.Stop()
+            sys.Button3.PerformClick()
+            Assert.AreEqual({"提示: 代理服务器连接成功", "提示: 代理服务器连接失败"}, Shown.ToArray())
+        Finally
+            proxy.Close()
+            sys.Close()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub MinimizeHidesToTheTrayOnlyWithSoftIcoTrue()
+        ' Minimizing needs the window manager that .ci/run starts.
+        Dim main As FrmMain = TelneTo.My.MyProject.Forms.FrmMain
+        main.Show()
+        Try
+            Mod_File.SoftIcoTrue = False
+            main.WindowState = FormWindowState.Minimized
+            WaitFor(Function() main.WindowState = FormWindowState.Minimized)
+            Assert.IsTrue(main.Visible)
+            Assert.IsFalse(main.Notifyicon.Visible)
+            main.WindowState = FormWindowState.Normal
+            WaitFor(Function() main.WindowState = FormWindowState.Normal)
+            Mod_File.SoftIcoTrue = True
+            main.WindowState = FormWindowState.Minimized
+            WaitFor(Function() Not main.Visible)
+            Assert.IsTrue(main.Notifyicon.Visible)
+        Finally
+            Mod_File.LoadConfig()
+            main.Notifyicon.Visible = False
+            main.ToolStripMenuItem_29.PerformClick()
         End Try
     End Sub
 
@@ -121,6 +183,7 @@ Public Class OptionsTests
             Dim splash As FrmWelcome = TelneTo.My.MyProject.Forms.FrmWelcome
             main.Show()
             main.Task_Hashtable.Add(task, "OptionsExit")
+            main.Notifyicon.Visible = True
             ResetBoxes(DialogResult.Cancel)
             main.ToolStripButton_5.PerformClick()
             Assert.AreEqual({"提示: 还有任务在运行,强行退出不保存任务进度。"}, Shown.ToArray())
@@ -132,6 +195,7 @@ Public Class OptionsTests
             main.ToolStripButton_5.PerformClick()
             Assert.AreEqual(1, Shown.Count)
             Assert.IsTrue(main.IsDisposed)
+            Assert.IsFalse(main.Notifyicon.Visible)
             StringAssert.Contains("<TaskState>0<", IO.File.ReadAllText(task))
         Finally
             IO.File.Delete(task)

@@ -112,6 +112,9 @@ Public Class TaskTests
         Assert.IsFalse(IO.Directory.Exists(AppPath("TaskList\T分类乙")))
         Assert.IsNull(FindNode(m.TreeView.Nodes, "T分类乙"))
         Assert.AreEqual(1, Shown.Count)
+        ' The next click in the tree reads its selected node.
+        Assert.IsNotNull(m.TreeView.SelectedNode)
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.TreeView, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
     End Sub
 
     <Test>
