@@ -339,8 +339,9 @@ Public Class FrmGet
     End Sub
 
     ''' <summary>
-    ''' With a 导航页 row's IFUrlRepeat, True for a URL it found that this task collected before (this run or in its URL
-    ''' file), unless IfGet_Repeat and the URL contains Repeat_Flag. A new URL is claimed here.
+    ''' With a 导航页 row's IFUrlRepeat, True for a URL it found that this task collected before
+    ''' (this run or in its URL file), unless IfGet_Repeat and the URL contains Repeat_Flag. A new
+    ''' URL is claimed here.
     ''' </summary>
     Private Function IsRepeat(ByVal Url As String, ByVal Row As Hashtable) As Boolean
         If Not IsOn(Row, "IFUrlRepeat") Then Return False
