@@ -30,10 +30,7 @@ Public Class GetTests
 
     <OneTimeSetUp>
     Public Sub StartSite()
-        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Site = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
-        probe.Stop()
+        Site = "http://127.0.0.1:" & FreePort() & "/"
         Listener = New HttpListener
         Listener.Prefixes.Add(Site)
         Listener.Start()

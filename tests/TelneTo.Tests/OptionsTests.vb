@@ -73,10 +73,7 @@ Public Class OptionsTests
 
     <Test>
     Public Sub ProxyTestFetchesTheTestPageThroughTheDialogsProxy()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
-        probe.Stop()
+        Dim port As Integer = FreePort()
         Dim proxy As New Net.HttpListener
         proxy.Prefixes.Add("http://+:" & port & "/")
         proxy.Start()

@@ -21,10 +21,7 @@ Public Class TimerTests
         Mod_File.LoadConfig()
         Main = TelneTo.My.MyProject.Forms.FrmMain
         Main.Show()
-        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim url As String = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
-        probe.Stop()
+        Dim url As String = "http://127.0.0.1:" & FreePort() & "/"
         Release.Reset()
         Server = New HttpListener
         Server.Prefixes.Add(url)

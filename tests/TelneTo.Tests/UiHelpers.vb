@@ -44,6 +44,14 @@ Module UiHelpers
         Loop
     End Sub
 
+    ''' <summary>A port on 127.0.0.1 that nothing listens on now.</summary>
+    Public Function FreePort() As Integer
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+    End Function
+
     ''' <summary>A file or folder under the program's folder (this test folder).</summary>
     Public Function AppPath(ByVal relative As String) As String
         Return IO.Path.Combine(Application.StartupPath, relative.Replace("\"c, IO.Path.DirectorySeparatorChar))
