@@ -10,17 +10,21 @@ Public Class FrmSqlServer
             MessageBox.Show("请填写用户名！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Exit Sub
         End If
-        Dim StrGetConnect As String = ""
-        If IfWin.Checked = True Then
-            StrGetConnect = "Server=" & ServerName.Text & ";Trusted_Connection=True;Database=" & DataBaseName.Text & ";"
-        Else
-            StrGetConnect = "Server=" & ServerName.Text & ";Trusted_Connection=False;Database=" & DataBaseName.Text & ";Uid=" & username.Text & ";Pwd=" & password.Text & ";"
+        ' The builder quotes a value that holds a semicolon or an equals sign.
+        Dim StrGetConnect As New SqlConnectionStringBuilder
+        StrGetConnect("Server") = ServerName.Text
+        StrGetConnect("Trusted_Connection") = IfWin.Checked
+        StrGetConnect("Database") = DataBaseName.Text
+        If IfWin.Checked = False Then
+            StrGetConnect("Uid") = username.Text
+            StrGetConnect("Pwd") = password.Text
         End If
         Dim ConnectDataBase As SqlConnection
         Try
             ConnectDataBase = New SqlConnection()
-            ConnectDataBase.ConnectionString = StrGetConnect
+            ConnectDataBase.ConnectionString = StrGetConnect.ConnectionString
             ConnectDataBase.Open()
+            ConnectDataBase.Close()
             MessageBox.Show("Sql Server链接成功！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Catch
             MessageBox.Show("Sql Server链接失败！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -37,8 +41,8 @@ Public Class FrmSqlServer
     End Sub
 
     ''' <summary>
-    ''' This builds the same string as Button4 but checks no fields and opens no connection. Keep
-    ''' the two builders alike.
+    ''' This builds the same settings as Button4, as plain text that Button_DataSet_Click splits
+    ''' back at each ";", but checks no fields and opens no connection.
     ''' </summary>
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim StrGetConnect As String = ""

@@ -157,9 +157,9 @@ Partial Public Class FrmTaskAdd
                 title = TaskFilePath
                 Itemname = TaskFileName
             End If
-            If TaskFilePath = "" Then
-                ' New task only: a non-empty Dir result means a file with this name already
-                ' exists.
+            If TaskFilePath = "" Or StrComp(title, TaskFilePath, CompareMethod.Text) <> 0 Then
+                ' A new task, or an edit that moves the task: a non-empty Dir result means a file
+                ' with this name already exists.
                 If Dir(title) <> "" Then
                     If MessageBox.Show("此任务名已存在,确定将覆盖原任务!", "警告", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) <> DialogResult.OK Then
                         ' On cancel the name turns red to show it clashes with an existing task.
@@ -167,10 +167,6 @@ Partial Public Class FrmTaskAdd
                         Exit Sub
                     End If
                 End If
-            ElseIf title <> TaskFilePath Then
-                ' Editing a task whose target path changed. The old file is deleted here, before
-                ' the new file is written in the Try below.
-                fso.DeleteFile(TaskFilePath, False)
             End If
 
             Try
@@ -222,6 +218,9 @@ Partial Public Class FrmTaskAdd
                 IXmlText.WriteEndDocument()
                 IXmlText.Flush()
                 IXmlText.Close()
+                ' Editing a task whose target path changed: the old file is deleted once the new
+                ' one is written, before CreateXml lists the folder.
+                If TaskFilePath <> "" And StrComp(title, TaskFilePath, CompareMethod.Text) <> 0 Then fso.DeleteFile(TaskFilePath, False)
                 ' CreateXml is given the path only after the writer is flushed and closed.
                 CreateXml(title)
             Catch ex As Exception

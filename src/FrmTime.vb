@@ -27,17 +27,18 @@ Public Class FrmTime
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim TimerOn As Boolean = FrmMain.Timer_TaskTime.Enabled
         SaveToXML()
         FrmMain.TimeTaskNum = 0
-        FrmMain.Timer_TaskTime.Enabled = CheckBox1.Checked '确定保存后立即启动定时器
+        FrmMain.Timer_TaskTime.Enabled = CheckBox1.Checked Or TimerOn '确定保存后立即启动定时器，已在运行的定时器照常运行
     End Sub
 
     ''' <summary>
     ''' Rewrites the Root element of the existing file at TaskTimesXMLPath from the form. The file
-    ''' must already exist and hold a Root element.
+    ''' must already exist and hold a Root element; else the error is shown and the form stays open.
     ''' </summary>
     Private Sub SaveToXML()
-        On Error Resume Next
+        On Error GoTo SaveError
         If FrmMain.Timer_TaskTime.Enabled Then
             FrmMain.Timer_TaskTime.Enabled = False
         End If
@@ -106,5 +107,8 @@ Public Class FrmTime
         XmlDoc = Nothing
         Me.Close()
         MessageBox.Show("信息保存成功" & vbCrLf & "任务定时器已经在运行!", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Exit Sub
+SaveError:
+        MessageBox.Show(Err.Description, "信息保存出错", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 End Class

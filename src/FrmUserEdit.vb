@@ -29,7 +29,7 @@ Public Class FrmUserEdit
 
 
         ''注册表post链接地址
-        sPostUrl = Sum_ServerUrl & "/renvonor_userinfo.asp?username=" & Sum_username & "&password=" & Mid(RegCheck.MD5Create(Sum_userpassword), 1, 16)
+        sPostUrl = Sum_ServerUrl & "/renvonor_userinfo.asp?username=" & Uri.EscapeDataString(Sum_username) & "&password=" & Mid(RegCheck.MD5Create(Sum_userpassword), 1, 16)
 
         SumFunctionLibrary = New SumFunctionLibrary
 
@@ -150,13 +150,13 @@ Public Class FrmUserEdit
 
         Dim SumFunctionLibrary As SumFunctionLibrary
 
-        PostData = "username=" & UserName.Text.Trim() & "&password=" & u_password & "&LinkMan=" & LinkMan.Text & _
-        "&Mobile=" & Mobile.Text & _
-        "&Phone=" & Phone.Text & _
-        "&Fax=" & Fax.Text & _
-        "&Address=" & Address.Text & _
-        "&Email=" & Email.Text & _
-        "&QQ=" & QQ.Text & "&RegCode=" & u_Computerid & "&PassWord2=" & u_password2
+        PostData = "username=" & Uri.EscapeDataString(UserName.Text.Trim()) & "&password=" & u_password & "&LinkMan=" & Uri.EscapeDataString(LinkMan.Text) & _
+        "&Mobile=" & Uri.EscapeDataString(Mobile.Text) & _
+        "&Phone=" & Uri.EscapeDataString(Phone.Text) & _
+        "&Fax=" & Uri.EscapeDataString(Fax.Text) & _
+        "&Address=" & Uri.EscapeDataString(Address.Text) & _
+        "&Email=" & Uri.EscapeDataString(Email.Text) & _
+        "&QQ=" & Uri.EscapeDataString(QQ.Text) & "&RegCode=" & Uri.EscapeDataString(u_Computerid) & "&PassWord2=" & u_password2
 
         SumFunctionLibrary = New SumFunctionLibrary
 

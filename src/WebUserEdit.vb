@@ -5,7 +5,7 @@ Public Class WebUserEdit
         Dim url As String
         Dim s_userpassword As String
         s_userpassword = Mid(RegCheck.MD5Create(Mod_File.Sum_userpassword), 1, 16)
-        url = Mod_File.Sum_ServerUrl & "/renvonor_userinfo.asp?username=" & Mod_File.Sum_username & "&password=" & s_userpassword & "&computerid_New=" & Mod_File.MyComputerID
+        url = Mod_File.Sum_ServerUrl & "/renvonor_userinfo.asp?username=" & Uri.EscapeDataString(Mod_File.Sum_username) & "&password=" & s_userpassword & "&computerid_New=" & Mod_File.MyComputerID
         WebBrowser1.Navigate(url)
 
     End Sub

@@ -14,7 +14,7 @@ Public Class Welcome
         Dim SumFunctionLibrary As New SumFunctionLibrary
         Dim sPostUrl, Myresult, u_userclass As String
 
-        sPostUrl = Sum_ServerUrl & "/renvonor_userinfo.asp?username=" & UserName.Text & "&password=" & Mid(RegCheck.MD5Create(PassWord.Text), 1, 16)
+        sPostUrl = Sum_ServerUrl & "/renvonor_userinfo.asp?username=" & Uri.EscapeDataString(UserName.Text) & "&password=" & Mid(RegCheck.MD5Create(PassWord.Text), 1, 16)
         Myresult = SumFunctionLibrary.GetPageCode(sPostUrl, "Default", "", HttpTimeout, chkUseProxy, txtProxyAddress, txtProxyPort, txtUserName, txtPassword, txtDomain)
         u_userclass = SumFunctionLibrary.GetContent(Myresult, "<userclass>", "</userclass>", 0)
 

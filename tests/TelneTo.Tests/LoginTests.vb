@@ -70,6 +70,29 @@ Public Class LoginTests
     End Sub
 
     <Test>
+    Public Sub NameWithAPlusSignReachesTheServerAsTyped()
+        Dim main As FrmMain = TelneTo.My.MyProject.Forms.FrmMain
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "users-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "users.xml"), IO.File.ReadAllText(AppPath("www\users.xml")).Replace(">demo<", ">demo+1<"))
+        Dim otherPort As String = FreePort().ToString()
+        Dim server As New Threading.Thread(Sub() StubServer.StubServer.Main({otherPort, dir})) With {.IsBackground = True}
+        server.Start()
+        Threading.Thread.Sleep(500)
+        Mod_File.Sum_ServerUrl = "http://127.0.0.1:" & otherPort
+        Try
+            Dim login As Welcome = OpenLogin()
+            login.UserName.Text = "demo+1"
+            login.PassWord.Text = "demo2026"
+            login.B_Login.PerformClick()
+            Assert.IsEmpty(Shown)
+            Assert.AreEqual("demo+1", main.TxtUser.Text)
+        Finally
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Test>
     Public Sub EmptyFieldsWrongPasswordAndNoServerAreRefused()
         Dim main As FrmMain = TelneTo.My.MyProject.Forms.FrmMain
         Mod_File.IfSaveUserLog = True

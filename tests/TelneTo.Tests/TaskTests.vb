@@ -162,6 +162,31 @@ Public Class TaskTests
     End Sub
 
     <Test>
+    Public Sub EditRenameAsksBeforeReplacingAnotherTaskAndKeepsTheOldFileWhenTheWriteFails()
+        ResetBoxes(DialogResult.Cancel)
+        Dim m As FrmMain = Main()
+        m.TreeView.SelectedNode = NewCategory("T改名")
+        Dim pathA As String = NewTask("T改名甲", "T改名")
+        Dim pathB As String = NewTask("T改名乙", "T改名")
+        Dim before As String = IO.File.ReadAllText(pathB)
+        Row("T改名甲").Selected = True
+        m.ToolStripMenuItem_27.PerformClick()
+        Dim f As FrmTaskAdd = TelneTo.My.MyProject.Forms.FrmTaskAdd
+        f.TreeView_ItemPath.SelectedNode = FindNode(f.TreeView_ItemPath.Nodes, "T改名")
+        f.TaskName.Text = "T改名乙"
+        f.Button_Ok.PerformClick()
+        Assert.AreEqual(1, Shown.Count, "the other task's name is asked about")
+        StringAssert.Contains("此任务名已存在", Shown(0))
+        Assert.AreEqual(before, IO.File.ReadAllText(pathB))
+        Assert.IsTrue(IO.File.Exists(pathA))
+        ' A name with a folder separator: the new file can't be written, so the old one stays.
+        f.TaskName.Text = "T改名/丙"
+        f.Button_Ok.PerformClick()
+        Assert.IsTrue(IO.File.Exists(pathA), String.Join("; ", Shown))
+        StringAssert.Contains("创建任务出错", Shown(1))
+    End Sub
+
+    <Test>
     Public Sub DeleteRemovesFileAndRow()
         ResetBoxes(DialogResult.OK)
         Dim m As FrmMain = Main()
@@ -253,8 +278,19 @@ Public Class TaskTests
         f.Button_DataSet.PerformClick()
         Dim sql As FrmSqlServer = TelneTo.My.MyProject.Forms.FrmSqlServer
         Assert.AreEqual({"s", "d", "u", "p"}, {sql.ServerName.Text, sql.DataBaseName.Text, sql.username.Text, sql.password.Text})
-        sql.ServerName.Text = "127.0.0.1"
+        ' The test button reaches the server with a password holding a semicolon; nothing answers there.
+        Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Dim reached As Boolean
+        server.Start()
+        server.BeginAcceptTcpClient(Sub(ar)
+                                        reached = True
+                                        server.EndAcceptTcpClient(ar).Close()
+                                    End Sub, Nothing)
+        sql.ServerName.Text = "127.0.0.1," & CType(server.LocalEndpoint, Net.IPEndPoint).Port
+        sql.password.Text = "p;w=1"
         sql.Button4.PerformClick()
+        server.Stop()
+        Assert.IsTrue(reached)
         Assert.AreEqual({"提示: Sql Server链接失败！"}, Shown.ToArray())
         sql.Close()
         f.TabControl1.SelectedTab = f.TabPage2

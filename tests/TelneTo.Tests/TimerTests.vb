@@ -108,6 +108,7 @@ Public Class TimerTests
             Main.ToolStripMenuItem_42.PerformClick()
         Next
         Dim f As FrmTime = TelneTo.My.MyProject.Forms.FrmTime
+        Dim wasOn As Boolean = Main.Timer_TaskTime.Enabled
         f.DateTime_Day.Value = due.Date
         f.DateTime_Hours.Value = due.Hour
         f.DateTime_Minutes.Value = due.Minute
@@ -118,7 +119,7 @@ Public Class TimerTests
         ResetBoxes()
         f.Button2.PerformClick()
         Assert.AreEqual({"提示: 信息保存成功" & vbCrLf & "任务定时器已经在运行!"}, Shown)
-        Assert.AreEqual(startTimer, Main.Timer_TaskTime.Enabled)
+        Assert.AreEqual(startTimer Or wasOn, Main.Timer_TaskTime.Enabled, "a running timer goes on")
     End Sub
 
     Private Function HasTab(path As String) As Boolean
@@ -146,9 +147,10 @@ Public Class TimerTests
     <Test>
     Public Sub ScheduleIsSavedAndReadBackAndAFutureOneStartsNothing()
         Dim due As Date = Now.Date.AddDays(1).AddHours(8).AddMinutes(9).AddSeconds(45)
-        Schedule(due, False, True, False, PathA)
-        ' Added later: the first stays, and adding a task twice lists it once.
-        Schedule(due, False, True, True, PathB, PathB)
+        Schedule(due, False, True, True, PathA)
+        ' Added later, with the start box clear: the first stays, the timer goes on, and adding a
+        ' task twice lists it once.
+        Schedule(due, False, True, False, PathB, PathB)
         Dim doc As New XmlDocument
         doc.Load(AppPath("TaskTimesList.xml"))
         Assert.AreEqual({PathA, PathB}, doc.SelectNodes("Root/Task/TaskFilePath").Cast(Of XmlNode).Select(Function(n) n.InnerText).ToArray())
@@ -165,6 +167,19 @@ Public Class TimerTests
         Assert.IsTrue(Main.Timer_TaskTime.Enabled)
         Assert.IsEmpty(Main.Task_Hashtable)
         Assert.IsFalse(HasTab(PathA) Or HasTab(PathB))
+    End Sub
+
+    <Test>
+    Public Sub SaveWithoutTheScheduleFileSaysSoAndKeepsTheFormOpen()
+        IO.File.Delete(AppPath("TaskTimesList.xml"))
+        SelectRow(PathA)
+        Main.ToolStripMenuItem_42.PerformClick()
+        Dim f As FrmTime = TelneTo.My.MyProject.Forms.FrmTime
+        ResetBoxes()
+        f.Button2.PerformClick()
+        Assert.AreEqual(1, Shown.Count)
+        StringAssert.Contains("保存出错", Shown(0))
+        Assert.IsTrue(f.Visible)
     End Sub
 
     <Test>
