@@ -146,6 +146,7 @@ Public Class FrmMain
             For Each tp In TabControl.TabPages
                 If tp.Tag = filePath Then
                     TabControl.TabPages.Remove(tp)
+                    tp.Dispose()
                 End If
             Next
         Else
@@ -281,6 +282,7 @@ Public Class FrmMain
                 For Each tp In TabControl.TabPages
                     If tp.Tag = tempString2 Then
                         TabControl.TabPages.Remove(tp)
+                        tp.Dispose()
                     End If
                 Next
                 Dim NewPage As New TabPage(tempString)
@@ -358,7 +360,9 @@ Public Class FrmMain
                 MessageBox.Show("此任务在运行，请先停止，再关闭。", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            TabControl.TabPages.Remove(TabControl.SelectedTab)
+            Dim tp As TabPage = TabControl.SelectedTab
+            TabControl.TabPages.Remove(tp)
+            tp.Dispose()
         Catch Exp As Exception
             MessageBox.Show(Exp.Message, "非法操作.012", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

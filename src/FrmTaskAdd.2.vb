@@ -71,6 +71,7 @@ Partial Public Class FrmTaskAdd
 
 
     Private Sub FrmTaskAdd_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+        e.Cancel = True
         System.Diagnostics.Process.Start("http://www.vendor.example/renvonor/help/")
     End Sub
 

@@ -369,7 +369,7 @@ Partial Public Class FrmTaskAdd
             Lv_PageList.Items.Item(i).SubItems(1).Text = StartID.Text
             Lv_PageList.Items.Item(i).SubItems(2).Text = OverID.Text
             Lv_PageList.Items(i).SubItems(3).Text = UpdateID.Value
-            Lv_PageList.Items.Item(i).ImageKey = 0
+            Lv_PageList.Items.Item(i).ImageIndex = 0
             L_UrlTemp.ForeColor = Color.Black
             L_StartID.ForeColor = Color.Black
             L_OverID.ForeColor = Color.Black

@@ -183,6 +183,8 @@ Line1:
         ' After a reset, IFGetAllHtml is left checked rather than cleared.
         IFGetAllHtml.Checked = True
         IfVer.Checked = False
+        IFGUID.Checked = False
+        IfSaveDownPicAdd.Checked = False
     End Sub
 
     Private Sub LV_InfoFlag_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -12,6 +12,7 @@ Partial Public Class FrmTaskAdd
                 FileStr = objDialog.FileName
             End If
         End Using 'using可以释放占用的资源，不必调用 objDialog.Dispose() 类
+        If FileStr = "" Then Exit Sub '取消选择文件
         Try
             Dim txtClass As Cls_Txt
             txtClass = New Cls_Txt()
@@ -21,6 +22,7 @@ Partial Public Class FrmTaskAdd
             For i As Integer = 0 To UBound(temArr)
                 If InStr(temArr(i), "{/}") > 0 Then
                     Dim tmpArry() As String = Split(temArr(i), "{/}")
+                    ReDim Preserve tmpArry(3) '不足四段的行，缺少的列留空
                     Dim tmpItem As ListViewItem
                     tmpItem = Lv_PageList.Items.Add(tmpArry(0), 0)
                     tmpItem.SubItems.Add(tmpArry(1))

@@ -161,7 +161,7 @@ Module Mod_File
         Dim objTwoDotPattern As New Regex("[0-9]*[.][0-9]*[.][0-9]*")
         Dim objTwoMinusPattern As New Regex("[0-9]*[-][0-9]*[-][0-9]*")
         Dim strValidRealPattern As String = "^([-]|[.]|[-.]|[0-9])[0-9]*[.]*[0-9]+$"
-        Dim strValidIntegerPattern As String = "^([-]|[0-9])[0-9]*$"
+        Dim strValidIntegerPattern As String = "^[-]?[0-9]+$"
 
         Dim objNumberPattern As New Regex("(" & strValidRealPattern & ")|(" & strValidIntegerPattern & ")")
 
