@@ -1,5 +1,4 @@
 Imports System.Data.OleDb
-Imports CLPubCls
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmTaskAdd

@@ -1,5 +1,4 @@
 Imports OperClass
-Imports CLPubXml
 Imports System.Text.RegularExpressions
 Imports Scripting
 Imports System.Management
