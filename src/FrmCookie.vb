@@ -3,7 +3,7 @@ Public Class FrmCookie
     Private Sub Url_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Url.DragEnter
         WebBrowser1.Navigate(Me.Url.Text)
     End Sub
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Url.KeyPress
+    Private Sub Url_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Url.KeyPress
         If e.KeyChar = Chr(13) Then
             Strue = False
             WebBrowser1.Navigate(Me.Url.Text)
@@ -14,7 +14,7 @@ Public Class FrmCookie
         Strue = True
         WebBrowser1.Navigate(Me.Url.Text)
     End Sub
-    Private Sub FrmLogin_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmCookie_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
     End Sub
     Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         ' Only the browse button sets Strue; pages opened with Enter clear it, so they never

@@ -467,10 +467,10 @@ Public Class FrmMain
         Me.Hide()
     End Sub
     ''' <summary>
-    ''' Handles ToolStripMenuItem_32. The tray icon is shown so the hidden window can be brought
-    ''' back by double-click or the tray menu.
+    ''' The tray icon is shown so the hidden window can be brought back by double-click or the tray
+    ''' menu.
     ''' </summary>
-    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_32.Click
+    Private Sub ToolStripMenuItem_32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_32.Click
         Me.Hide()
         Notifyicon.Visible = True
     End Sub
@@ -566,7 +566,7 @@ Public Class FrmMain
     Private Sub ToolStripMenuItem_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_9.Click
         EditTask()
     End Sub
-    Private Sub ToolStripMenuItem5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
+    Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
         Welcome.B_Login.Enabled = True
         Welcome.Show()
         Me.Hide()
@@ -674,7 +674,7 @@ Public Class FrmMain
         FrmReg.Owner = Me
     End Sub
 
-    Private Sub ToolStripButton13_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SoftReg_ToolStripButton13.Click
+    Private Sub SoftReg_ToolStripButton13_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SoftReg_ToolStripButton13.Click
         FrmReg.Show()
         FrmReg.Owner = Me
     End Sub

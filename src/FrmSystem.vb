@@ -1,6 +1,6 @@
 Imports System.Xml
 Public Class FrmSystem
-    Private Sub chkUseProxy_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sys_chkUseProxy.CheckedChanged
+    Private Sub Sys_chkUseProxy_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sys_chkUseProxy.CheckedChanged
         SetupEnabled()
     End Sub
 
@@ -17,7 +17,7 @@ Public Class FrmSystem
         Button3.Enabled = Sys_txtProxyAddress.Enabled
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sys_SoftIcoTrue.CheckedChanged
+    Private Sub Sys_SoftIcoTrue_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sys_SoftIcoTrue.CheckedChanged
         FrmMain.Notifyicon.Visible = Sys_SoftIcoTrue.Checked
     End Sub
 
@@ -76,7 +76,7 @@ Public Class FrmSystem
         Sys_TautologyNum.Value = TautologyNum
         Sys_ReWebNum.Value = ReWebNum
         Sys_RuningTaskNum.Value = RuningTaskNum
-        ' Setting this raises CheckBox1_CheckedChanged when the value differs, so the tray icon
+        ' Setting this raises Sys_SoftIcoTrue_CheckedChanged when the value differs, so the tray icon
         ' changes at once, and Cancel does not undo it.
         Sys_SoftIcoTrue.Checked = SoftIcoTrue
 

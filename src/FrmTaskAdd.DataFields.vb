@@ -5,7 +5,7 @@ Imports System.IO
 Partial Public Class FrmTaskAdd
     Inherits System.Windows.Forms.Form
 
-    Private Sub Lv_UrlFlag_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub Lv_UrlList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 Handles Lv_UrlList.SelectedIndexChanged
         ' If one column is missing or holds text CBool cannot convert, that assignment is skipped
         ' and the remaining fields are still filled.

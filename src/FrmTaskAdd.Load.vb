@@ -48,7 +48,7 @@ Partial Public Class FrmTaskAdd
     End Sub
 
 
-    Private Sub ifGetCharset_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IfGetCharset.CheckedChanged
+    Private Sub IfGetCharset_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IfGetCharset.CheckedChanged
         ' While automatic charset detection is on, the manual choice is disabled and reset to
         ' "Default".
         Me.SiteCharset.Enabled = Not Me.IfGetCharset.Checked

@@ -60,7 +60,7 @@ Partial Public Class FrmTaskAdd
         NextPageFlag.Focus() '及时获取焦点
     End Sub
 
-    Private Sub TabC_Dh_TQ_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabC_Dh_TQ.Click
+    Private Sub TabC_Dh_TQ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabC_Dh_TQ.Click
         If TabC_Dh_TQ.SelectedIndex = 2 Then
             TabC_Dh_TQ.SelectTab(0)
             Frm_Replace.StrType = 1
@@ -70,7 +70,7 @@ Partial Public Class FrmTaskAdd
         End If
     End Sub
 
-    Private Sub tabControl2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl2.Click
+    Private Sub TabControl2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl2.Click
         If TabControl2.SelectedIndex = 2 Then
             TabControl2.SelectTab(0)
             Frm_Replace.StrType = 2
@@ -87,7 +87,7 @@ Partial Public Class FrmTaskAdd
         End If
     End Sub
 
-    Private Sub IfWriteLog_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfWriteTaskLog.CheckedChanged
+    Private Sub IfWriteTaskLog_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfWriteTaskLog.CheckedChanged
         TaskLogSavePath.Enabled = IfWriteTaskLog.Checked
         Button_LogFilePath.Enabled = IfWriteTaskLog.Checked
         If IfWriteTaskLog.Checked = False Then
@@ -129,7 +129,7 @@ Partial Public Class FrmTaskAdd
         UrlFlagRerun()
     End Sub
 
-    Private Sub IfVer_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfVer.CheckedChanged
+    Private Sub IfVer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IfVer.CheckedChanged
         Info_Flag_R.Enabled = Not IfVer.Checked
         If IfVer.Checked = True Then
             Label_Info_Flag_L.Text = "常量数值:"
