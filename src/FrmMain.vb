@@ -81,11 +81,11 @@ Public Class FrmMain
         End Try
     End Sub
     '在列表中显示指定目录下的文件
-    Public Sub ListFiles(ByVal Patha As String, ByVal abc As Boolean, ByVal PItemName As String)
+    Public Sub ListFiles(ByVal FolderPath As String, ByVal IncludeSubfolders As Boolean, ByVal PItemName As String)
         ' Clears the list first, so a call shows only the files found from this point on.
         Try
             ListView_Task.Items.Clear() '加载后先清除下列表中的内容
-            Dim DirObj As New System.IO.DirectoryInfo(Patha)
+            Dim DirObj As New System.IO.DirectoryInfo(FolderPath)
             Dim fileobj As System.IO.FileInfo
             Dim dirinfo As System.IO.DirectoryInfo
             For Each fileobj In DirObj.GetFiles
@@ -95,7 +95,7 @@ Public Class FrmMain
                     ReadXml(System.IO.Path.GetDirectoryName(fileobj.FullName) & "\" & fileobj.Name, PItemName)
                 End If
             Next
-            If abc = True Then '包含子文件夹
+            If IncludeSubfolders = True Then '包含子文件夹
                 For Each dirinfo In DirObj.GetDirectories
                     ListFiles(dirinfo.FullName, True, PItemName)
                 Next
@@ -236,9 +236,9 @@ Public Class FrmMain
             ' back from each running task's file.
             If tempNode.Text = "正在运行" Then
                 ListView_Task.Items.Clear()
-                Dim oTh As DictionaryEntry
-                For Each oTh In Task_Hashtable
-                    ReadXml(oTh.Key, oTh.Value)
+                Dim Entry As DictionaryEntry
+                For Each Entry In Task_Hashtable
+                    ReadXml(Entry.Key, Entry.Value)
                 Next
                 Exit Sub
             End If
@@ -261,13 +261,13 @@ Public Class FrmMain
         ' Index 1 means running, so a second start is ignored.
         If ListView_Task.SelectedItems(0).ImageIndex = 1 Then Exit Sub
         Try
-            Dim tempString, tempString2 As String
+            Dim TaskName, TaskPath As String
             Dim tempState As Integer '暂时用于记录任务是暂停的还是停止的
-            tempString = ListView_Task.SelectedItems(0).Text
-            tempString2 = ListView_Task.SelectedItems(0).Tag
+            TaskName = ListView_Task.SelectedItems(0).Text
+            TaskPath = ListView_Task.SelectedItems(0).Tag
             tempState = ListView_Task.SelectedItems(0).ImageIndex
             ' Dir returns "" when the task file is missing.
-            If Dir(tempString2, FileAttribute.Normal) = "" Then
+            If Dir(TaskPath, FileAttribute.Normal) = "" Then
                 MessageBox.Show("找不到指定任务文件!", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
@@ -280,22 +280,22 @@ Public Class FrmMain
                 ' Any tab left from an earlier run of the same file is dropped before a new one is
                 ' made.
                 For Each tp In TabControl.TabPages
-                    If tp.Tag = tempString2 Then
+                    If tp.Tag = TaskPath Then
                         TabControl.TabPages.Remove(tp)
                         tp.Dispose()
                     End If
                 Next
-                Dim NewPage As New TabPage(tempString)
-                NewPage.Name = tempString
-                NewPage.Tag = tempString2
+                Dim NewPage As New TabPage(TaskName)
+                NewPage.Name = TaskName
+                NewPage.Tag = TaskPath
                 TabControl.Controls.Add(NewPage)
                 ' SelectTab(String) finds the tab by Name, which is the task name, so the first
                 ' tab with that name is chosen.
-                TabControl.SelectTab(tempString)
+                TabControl.SelectTab(TaskName)
                 ' Hashtable.Add throws on an existing key, so it runs only when this path isn't
                 ' already stored under this name.
-                If CStr(Task_Hashtable(tempString2)) <> tempString Then
-                    Task_Hashtable.Add(tempString2, tempString)
+                If CStr(Task_Hashtable(TaskPath)) <> TaskName Then
+                    Task_Hashtable.Add(TaskPath, TaskName)
                 End If
                 ListView_Task.SelectedItems(0).ImageIndex = 1
                 Dim child As New FrmGet
@@ -306,15 +306,15 @@ Public Class FrmMain
                 child.Parent = NewPage
                 child.FormBorderStyle = FormBorderStyle.None
                 child.Dock = DockStyle.Fill
-                child.T_TaskName = tempString
-                child.T_FilePathName = tempString2
-                child.Name = tempString2
+                child.T_TaskName = TaskName
+                child.T_FilePathName = TaskPath
+                child.Name = TaskPath
                 child.Tstart()
                 child.Show()
             End If
             ' The state codes written here, "0" stopped, "1" running and "2" paused, equal the row
             ' image indexes set beside them, because ReadXml reloads TaskState as the image.
-            EditTaskState(tempString2, "1") '修改任务状态为运行中
+            EditTaskState(TaskPath, "1") '修改任务状态为运行中
         Catch Exp As Exception
             MessageBox.Show(Exp.Message, "任务文件出错", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
@@ -323,12 +323,12 @@ Public Class FrmMain
         '停止采集网页
         If ListView_Task.SelectedItems.Count = 0 Then Exit Sub
         Try
-            Dim tempString2 As String
-            tempString2 = ListView_Task.SelectedItems(0).Tag
-            EditTaskState(tempString2, "0") '修改任务状态为停止
+            Dim TaskPath As String
+            TaskPath = ListView_Task.SelectedItems(0).Tag
+            EditTaskState(TaskPath, "0") '修改任务状态为停止
             ' Dropping the entry is what lets TabPageClose close this task's tab and stops
             ' FormClosing from warning about it.
-            Task_Hashtable.Remove(tempString2)
+            Task_Hashtable.Remove(TaskPath)
             ListView_Task.SelectedItems(0).ImageIndex = 0
         Catch Exp As Exception
             MessageBox.Show(Exp.Message, "非法操作.010", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -341,9 +341,9 @@ Public Class FrmMain
         ' as running.
         If ListView_Task.SelectedItems(0).ImageIndex <> 1 Then Exit Sub
         Try
-            Dim tempString2 As String
-            tempString2 = ListView_Task.SelectedItems(0).Tag
-            EditTaskState(tempString2, "2")
+            Dim TaskPath As String
+            TaskPath = ListView_Task.SelectedItems(0).Tag
+            EditTaskState(TaskPath, "2")
             ListView_Task.SelectedItems(0).ImageIndex = 2
         Catch Exp As Exception
             MessageBox.Show(Exp.Message, "非法操作.011", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -400,9 +400,9 @@ Public Class FrmMain
                 e.Cancel = True
                 Exit Sub
             Else
-                Dim oTh As DictionaryEntry
-                For Each oTh In Task_Hashtable
-                    EditTaskState(oTh.Key, "0")  '更新记录状态，任务为停止
+                Dim Entry As DictionaryEntry
+                For Each Entry In Task_Hashtable
+                    EditTaskState(Entry.Key, "0")  '更新记录状态，任务为停止
                 Next
             End If
         End If
@@ -537,10 +537,10 @@ Public Class FrmMain
     Private Sub ListView_Task_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView_Task.MouseClick
         On Error Resume Next
         If ListView_Task.SelectedItems.Count = 0 Then Exit Sub
-        Dim PangePag As TabPage
-        For Each PangePag In TabControl.TabPages
-            If PangePag.Tag = ListView_Task.SelectedItems(0).Tag Then
-                TabControl.SelectTab(PangePag)
+        Dim tp As TabPage
+        For Each tp In TabControl.TabPages
+            If tp.Tag = ListView_Task.SelectedItems(0).Tag Then
+                TabControl.SelectTab(tp)
             End If
         Next
     End Sub
@@ -689,8 +689,8 @@ Public Class FrmMain
         FrmTime.Show()
         FrmTime.Owner = Me
         ' The row's key is the task file path, so a task is listed once.
-        Dim tempString2 As String = ListView_Task.SelectedItems(0).Tag
-        If Not FrmTime.ListView1.Items.ContainsKey(tempString2) Then FrmTime.ListView1.Items.Add(tempString2, ListView_Task.SelectedItems(0).Text, 5).Tag = tempString2
+        Dim TaskPath As String = ListView_Task.SelectedItems(0).Tag
+        If Not FrmTime.ListView1.Items.ContainsKey(TaskPath) Then FrmTime.ListView1.Items.Add(TaskPath, ListView_Task.SelectedItems(0).Text, 5).Tag = TaskPath
     End Sub
     ''' <summary>
     ''' How many of the listed tasks the timer has started. FrmTime's OK sets it back to 0.

@@ -11,9 +11,9 @@ Handles Lv_UrlList.SelectedIndexChanged
         ' and the remaining fields are still filled.
         On Error Resume Next
         If Lv_UrlList.SelectedItems.Count = 0 Then Exit Sub
-        Dim TstrIndex As Integer = Lv_UrlList.SelectedItems(0).Index
-        PageName.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(1).Text
-        Dim strUrlType As String = Lv_UrlList.Items.Item(TstrIndex).SubItems(2).Text
+        Dim RowIndex As Integer = Lv_UrlList.SelectedItems(0).Index
+        PageName.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(1).Text
+        Dim strUrlType As String = Lv_UrlList.Items.Item(RowIndex).SubItems(2).Text
         ' Only this exact type text selects PageType. Any other value falls through to PageType1,
         ' whose handler clears and disables the URL options.
         If strUrlType = "导航页" Then
@@ -21,53 +21,53 @@ Handles Lv_UrlList.SelectedIndexChanged
         Else
             PageType1.Checked = True
         End If
-        NextPageUrlFlag.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(3).Text
-        IFUrlRepeat.Checked = CBool(Lv_UrlList.Items.Item(TstrIndex).SubItems(4).Text)
-        IfUrlRex.Checked = CBool(Lv_UrlList.Items.Item(TstrIndex).SubItems(5).Text)
-        IfGetBound.Checked = CBool(Lv_UrlList.Items.Item(TstrIndex).SubItems(6).Text)
-        GetBound_L.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(7).Text
-        GetBound_R.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(8).Text
-        IfGet_Repeat.Checked = CBool(Lv_UrlList.Items.Item(TstrIndex).SubItems(9).Text)
-        Repeat_Flag.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(10).Text
-        UrlReplace.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(11).Text
-        IfNextPage.Checked = CBool(Lv_UrlList.Items.Item(TstrIndex).SubItems(12).Text)
-        NextPageFlag.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(13).Text
-        NextPageMaxNum.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(14).Text
-        FilterCode.Text = Lv_UrlList.Items.Item(TstrIndex).SubItems(15).Text
+        NextPageUrlFlag.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(3).Text
+        IFUrlRepeat.Checked = CBool(Lv_UrlList.Items.Item(RowIndex).SubItems(4).Text)
+        IfUrlRex.Checked = CBool(Lv_UrlList.Items.Item(RowIndex).SubItems(5).Text)
+        IfGetBound.Checked = CBool(Lv_UrlList.Items.Item(RowIndex).SubItems(6).Text)
+        GetBound_L.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(7).Text
+        GetBound_R.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(8).Text
+        IfGet_Repeat.Checked = CBool(Lv_UrlList.Items.Item(RowIndex).SubItems(9).Text)
+        Repeat_Flag.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(10).Text
+        UrlReplace.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(11).Text
+        IfNextPage.Checked = CBool(Lv_UrlList.Items.Item(RowIndex).SubItems(12).Text)
+        NextPageFlag.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(13).Text
+        NextPageMaxNum.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(14).Text
+        FilterCode.Text = Lv_UrlList.Items.Item(RowIndex).SubItems(15).Text
     End Sub
 
     Private Sub B_Lv_UrlList_U_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 Handles B_Lv_UrlList_U.Click
         On Error Resume Next
         If Lv_UrlList.SelectedItems.Count = 0 Then Exit Sub
-        Dim TstrIndex As Integer
-        TstrIndex = Lv_UrlList.SelectedItems(0).Index
+        Dim RowIndex As Integer
+        RowIndex = Lv_UrlList.SelectedItems(0).Index
         ' The top row cannot move up.
-        If TstrIndex = 0 Then Exit Sub
+        If RowIndex = 0 Then Exit Sub
         Dim TempItem As ListViewItem = Lv_UrlList.SelectedItems(0)
         ' The item is removed and then reinserted one slot higher, which pushes the former
-        ' neighbour down into TstrIndex.
+        ' neighbour down into RowIndex.
         Lv_UrlList.Items.Remove(TempItem)
-        Lv_UrlList.Items.Insert(TstrIndex - 1, TempItem)
+        Lv_UrlList.Items.Insert(RowIndex - 1, TempItem)
         ' Column 0 of Lv_UrlList holds the row position, so both swapped rows are renumbered.
         ' Moving row 3 up puts it at index 1 with text "2", and the row it passed drops to index 2
         ' with text "3".
-        Lv_UrlList.Items(TstrIndex - 1).Text = TstrIndex
-        Lv_UrlList.Items(TstrIndex).Text = TstrIndex + 1
+        Lv_UrlList.Items(RowIndex - 1).Text = RowIndex
+        Lv_UrlList.Items(RowIndex).Text = RowIndex + 1
     End Sub
 
     Private Sub B_Lv_UrlList_M_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 Handles B_Lv_UrlList_M.Click
         On Error Resume Next
         If Lv_UrlList.SelectedItems.Count = 0 Then Exit Sub
-        Dim TstrIndex As Integer = Lv_UrlList.SelectedItems(0).Index
+        Dim RowIndex As Integer = Lv_UrlList.SelectedItems(0).Index
         ' The last row cannot move down.
-        If TstrIndex = Lv_UrlList.Items.Count - 1 Then Exit Sub
+        If RowIndex = Lv_UrlList.Items.Count - 1 Then Exit Sub
         Dim TempItem As ListViewItem = Lv_UrlList.SelectedItems(0)
         Lv_UrlList.Items.Remove(TempItem)
-        Lv_UrlList.Items.Insert(TstrIndex + 1, TempItem)
-        Lv_UrlList.Items(TstrIndex + 1).Text = TstrIndex + 2
-        Lv_UrlList.Items(TstrIndex).Text = TstrIndex + 1
+        Lv_UrlList.Items.Insert(RowIndex + 1, TempItem)
+        Lv_UrlList.Items(RowIndex + 1).Text = RowIndex + 2
+        Lv_UrlList.Items(RowIndex).Text = RowIndex + 1
     End Sub
 
     Private Sub IfGet_Repeat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -193,27 +193,27 @@ Handles LV_InfoFlag.SelectedIndexChanged
         ' covers the moment during a selection change when nothing is selected.
         On Error Resume Next
         If LV_InfoFlag.SelectedItems.Count = 0 Then Exit Sub
-        Dim TstrIndex As Integer = LV_InfoFlag.SelectedItems(0).Index
+        Dim RowIndex As Integer = LV_InfoFlag.SelectedItems(0).Index
         InfoName.Text = LV_InfoFlag.SelectedItems(0).Text
-        FieldName.Text = LV_InfoFlag.Items(TstrIndex).SubItems(1).Text
-        Info_Flag_L.Text = LV_InfoFlag.Items(TstrIndex).SubItems(2).Text
-        Info_Flag_R.Text = LV_InfoFlag.Items(TstrIndex).SubItems(3).Text
-        IfDelHtml.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(4).Text)
-        IfDelPBN.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(5).Text)
-        InfoNotNull.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(6).Text)
-        IFInfoRepeat.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(7).Text)
-        IfDownPic.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(8).Text)
-        IfDownFlash.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(9).Text)
-        DownSavePath.Text = LV_InfoFlag.Items(TstrIndex).SubItems(10).Text
-        IFSaveVD.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(11).Text)
-        VirtualDirectory.Text = LV_InfoFlag.Items(TstrIndex).SubItems(12).Text
-        IfAutoSubdirectory.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(13).Text)
-        InfoReplace.Text = LV_InfoFlag.Items(TstrIndex).SubItems(14).Text
-        IfSaveDownPicAdd.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(15).Text)
-        DownMax.Value = CDec(LV_InfoFlag.Items(TstrIndex).SubItems(16).Text)
-        IFGetAllHtml.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(17).Text)
-        IfVer.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(18).Text)
-        IFGUID.Checked = CBool(LV_InfoFlag.Items(TstrIndex).SubItems(19).Text)
+        FieldName.Text = LV_InfoFlag.Items(RowIndex).SubItems(1).Text
+        Info_Flag_L.Text = LV_InfoFlag.Items(RowIndex).SubItems(2).Text
+        Info_Flag_R.Text = LV_InfoFlag.Items(RowIndex).SubItems(3).Text
+        IfDelHtml.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(4).Text)
+        IfDelPBN.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(5).Text)
+        InfoNotNull.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(6).Text)
+        IFInfoRepeat.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(7).Text)
+        IfDownPic.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(8).Text)
+        IfDownFlash.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(9).Text)
+        DownSavePath.Text = LV_InfoFlag.Items(RowIndex).SubItems(10).Text
+        IFSaveVD.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(11).Text)
+        VirtualDirectory.Text = LV_InfoFlag.Items(RowIndex).SubItems(12).Text
+        IfAutoSubdirectory.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(13).Text)
+        InfoReplace.Text = LV_InfoFlag.Items(RowIndex).SubItems(14).Text
+        IfSaveDownPicAdd.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(15).Text)
+        DownMax.Value = CDec(LV_InfoFlag.Items(RowIndex).SubItems(16).Text)
+        IFGetAllHtml.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(17).Text)
+        IfVer.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(18).Text)
+        IFGUID.Checked = CBool(LV_InfoFlag.Items(RowIndex).SubItems(19).Text)
     End Sub
 
     Private Sub B_InfoFlag_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -259,27 +259,27 @@ Handles B_InfoFlag_Edit.Click
         ' created when the user cancels here.
         If MessageBox.Show("确定需要修改选中项？", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         ' Writes back in the same column order that B_InfoFlag_Add_Click uses.
-        Dim TstrIndex As Integer = Me.LV_InfoFlag.SelectedItems(0).Index
+        Dim RowIndex As Integer = Me.LV_InfoFlag.SelectedItems(0).Index
         Me.LV_InfoFlag.SelectedItems(0).Text = Me.InfoName.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(1).Text = Me.FieldName.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(2).Text = Me.Info_Flag_L.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(3).Text = Me.Info_Flag_R.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(4).Text = Me.IfDelHtml.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(5).Text = Me.IfDelPBN.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(6).Text = Me.InfoNotNull.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(7).Text = Me.IFInfoRepeat.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(8).Text = Me.IfDownPic.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(9).Text = Me.IfDownFlash.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(10).Text = Me.DownSavePath.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(11).Text = Me.IFSaveVD.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(12).Text = Me.VirtualDirectory.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(13).Text = Me.IfAutoSubdirectory.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(14).Text = Me.InfoReplace.Text
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(15).Text = Me.IfSaveDownPicAdd.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(16).Text = Me.DownMax.Value
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(17).Text = Me.IFGetAllHtml.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(18).Text = Me.IfVer.Checked
-        Me.LV_InfoFlag.Items(TstrIndex).SubItems(19).Text = Me.IFGUID.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(1).Text = Me.FieldName.Text
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(2).Text = Me.Info_Flag_L.Text
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(3).Text = Me.Info_Flag_R.Text
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(4).Text = Me.IfDelHtml.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(5).Text = Me.IfDelPBN.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(6).Text = Me.InfoNotNull.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(7).Text = Me.IFInfoRepeat.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(8).Text = Me.IfDownPic.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(9).Text = Me.IfDownFlash.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(10).Text = Me.DownSavePath.Text
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(11).Text = Me.IFSaveVD.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(12).Text = Me.VirtualDirectory.Text
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(13).Text = Me.IfAutoSubdirectory.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(14).Text = Me.InfoReplace.Text
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(15).Text = Me.IfSaveDownPicAdd.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(16).Text = Me.DownMax.Value
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(17).Text = Me.IFGetAllHtml.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(18).Text = Me.IfVer.Checked
+        Me.LV_InfoFlag.Items(RowIndex).SubItems(19).Text = Me.IFGUID.Checked
 
         LvInfoFlagRerun()
         Exit Sub
@@ -373,23 +373,23 @@ Handles IfGetBound.CheckedChanged
     Private Sub B_LV_InfoFlag_U_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 Handles B_LV_InfoFlag_U.Click
         If LV_InfoFlag.SelectedItems.Count = 0 Then Exit Sub
-        Dim TstrIndex As Integer = LV_InfoFlag.SelectedItems(0).Index
-        If TstrIndex = 0 Then Exit Sub
+        Dim RowIndex As Integer = LV_InfoFlag.SelectedItems(0).Index
+        If RowIndex = 0 Then Exit Sub
         Dim TempItem As ListViewItem = LV_InfoFlag.SelectedItems(0)
         ' Unlike the URL list, column 0 here is the data name, so moving a row needs no
         ' renumbering.
         LV_InfoFlag.Items.Remove(TempItem)
-        LV_InfoFlag.Items.Insert(TstrIndex - 1, TempItem)
+        LV_InfoFlag.Items.Insert(RowIndex - 1, TempItem)
     End Sub
 
     Private Sub B_LV_InfoFlag_M_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
 Handles B_LV_InfoFlag_M.Click
         If LV_InfoFlag.SelectedItems.Count = 0 Then Exit Sub
-        Dim TstrIndex As Integer = LV_InfoFlag.SelectedItems(0).Index
-        If TstrIndex = LV_InfoFlag.Items.Count - 1 Then Exit Sub
+        Dim RowIndex As Integer = LV_InfoFlag.SelectedItems(0).Index
+        If RowIndex = LV_InfoFlag.Items.Count - 1 Then Exit Sub
         Dim TempItem As ListViewItem = LV_InfoFlag.SelectedItems(0)
         LV_InfoFlag.Items.Remove(TempItem)
-        LV_InfoFlag.Items.Insert(TstrIndex + 1, TempItem)
+        LV_InfoFlag.Items.Insert(RowIndex + 1, TempItem)
     End Sub
 
     Private Sub PageType1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -136,7 +136,7 @@ Partial Public Class FrmTaskAdd
                 InfoList = xmldoc.CreateElement("InfoList")
                 ' Only the name, the field name and the virtual directory are trimmed. The left
                 ' and right markers and the replace text are written with their whitespace intact.
-                Dim strpageName As String = LV_InfoFlag.Items.Item(i).Text.Trim
+                Dim strInfoName As String = LV_InfoFlag.Items.Item(i).Text.Trim
                 Dim strFieldName As String = LV_InfoFlag.Items.Item(i).SubItems(1).Text.Trim
                 Dim strInfo_Flag_L As String = LV_InfoFlag.Items.Item(i).SubItems(2).Text
                 Dim strInfo_Flag_R As String = LV_InfoFlag.Items.Item(i).SubItems(3).Text
@@ -160,7 +160,7 @@ Partial Public Class FrmTaskAdd
                 Dim strIFGUID As Boolean = LV_InfoFlag.Items.Item(i).SubItems(19).Text
 
                 InfoName_ = xmldoc.CreateElement("InfoName")
-                InfoName_.InnerText = strpageName
+                InfoName_.InnerText = strInfoName
                 InfoList.AppendChild(InfoName_)
 
                 FieldName = xmldoc.CreateElement("FieldName")
@@ -509,7 +509,6 @@ Partial Public Class FrmTaskAdd
         On Error Resume Next
         If Lv_UrlList.SelectedItems.Count = 0 Then Exit Sub
         If MessageBox.Show("确定需要删除选中项？", "提示", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.OK Then Exit Sub
-        Dim strPageName As String = Lv_UrlList.SelectedItems.Item(0).SubItems(1).Text
         Lv_UrlList.SelectedItems.Item(0).Remove()
         Dim i As Integer
         ' Sequence numbers are rebuilt after removal. Rows 1, 2, 3 with row 2 deleted become 1, 2.

@@ -105,24 +105,21 @@ Public Class FrmWelcome
             Exit Sub
         End If
         Try
-            Dim CpH As System.Net.HttpWebRequest = TryCast(System.Net.WebRequest.Create(URL), System.Net.HttpWebRequest)
-            CpH.Timeout = 6000
-            CpH.AllowAutoRedirect = True
-            CpH.MaximumAutomaticRedirections = 3
-            CpH.MaximumResponseHeadersLength = 4
-            Dim CpL As System.Net.HttpWebResponse
-            CpL = DirectCast(CpH.GetResponse, System.Net.HttpWebResponse)
-            Dim steamLength As Long = CpL.ContentLength
+            Dim Request As System.Net.HttpWebRequest = TryCast(System.Net.WebRequest.Create(URL), System.Net.HttpWebRequest)
+            Request.Timeout = 6000
+            Request.AllowAutoRedirect = True
+            Request.MaximumAutomaticRedirections = 3
+            Request.MaximumResponseHeadersLength = 4
+            Dim Response As System.Net.HttpWebResponse
+            Response = DirectCast(Request.GetResponse, System.Net.HttpWebResponse)
             Dim s As System.IO.Stream
-            s = CpL.GetResponseStream
+            s = Response.GetResponseStream
             Dim fs As System.IO.Stream
             fs = New System.IO.FileStream(Filename, System.IO.FileMode.Create)
-            Dim steamCount As Long = 0
             Dim Buffer() As Byte
             ReDim Buffer(1024)
             Dim ReadCount As Integer = s.Read(Buffer, 0, Buffer.Length)
             While ReadCount > 0
-                steamCount = ReadCount + steamCount
                 fs.Write(Buffer, 0, ReadCount)
                 ReadCount = s.Read(Buffer, 0, Buffer.Length)
             End While

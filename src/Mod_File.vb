@@ -184,7 +184,6 @@ Module Mod_File
         Try
             path = getPath(Node)
             Dim dir As New System.IO.DirectoryInfo(path)
-            Dim item As New ListViewItem
             Dim dirs() As System.IO.DirectoryInfo = dir.GetDirectories()
             If dirs.Length > 0 Then
                 For a = 0 To dirs.Length - 1
