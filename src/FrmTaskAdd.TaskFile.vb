@@ -170,10 +170,9 @@ Partial Public Class FrmTaskAdd
             End If
 
             Try
-                Dim IXmlText As Xml.XmlTextWriter = Nothing
                 ' A Nothing encoding makes XmlTextWriter write UTF-8 and leave out the encoding
                 ' attribute in the declaration.
-                IXmlText = New Xml.XmlTextWriter(title, Nothing)
+                Dim IXmlText As New Xml.XmlTextWriter(title, Nothing)
                 IXmlText.Formatting = Xml.Formatting.Indented '输出为缩进格式  
                 IXmlText.WriteStartDocument() '写开始符 
                 IXmlText.WriteComment("深维全能信息采集软件任务属性,下载地址：Http://Www.download.example")

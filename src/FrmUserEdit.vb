@@ -34,7 +34,6 @@ Public Class FrmUserEdit
         SumFunctionLibrary = New SumFunctionLibrary
 
         ''取得html并判断
-        Myresult = ""
         Myresult = SumFunctionLibrary.GetPageCode(sPostUrl, "Default", "", HttpTimeout, chkUseProxy, txtProxyAddress, txtProxyPort, txtUserName, txtPassword, txtDomain)
         If Myresult <> "" Then
 
