@@ -1,7 +1,7 @@
 Imports TelneTo
 
 ''' <summary>
-''' Categories and tasks (jobs 2 to 6): FrmMain's menus, FrmItem, FrmTaskAdd and its dialogs.
+''' Categories and tasks: FrmMain's menus, FrmItem, FrmTaskAdd and its dialogs.
 ''' </summary>
 <TestFixture>
 Public Class TaskTests
