@@ -28,7 +28,7 @@ Partial Class FrmMain
         Me.TxtUser = New System.Windows.Forms.ToolStripStatusLabel
         Me.Txt_LoginTime = New System.Windows.Forms.ToolStripStatusLabel
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
-        Me.ToolStripMenuItem_0 = New System.Windows.Forms.ToolStripMenuItem
+        Me.文件FToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem13 = New System.Windows.Forms.ToolStripMenuItem
@@ -36,33 +36,33 @@ Partial Class FrmMain
         Me.ToolStripMenuItem_1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem_2 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_32 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_隐藏界面 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_3 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_4 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_5 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_6 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_7 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_8 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_退出 = New System.Windows.Forms.ToolStripMenuItem
+        Me.项目PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_添加项目 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_项目重命名 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_删除项目 = New System.Windows.Forms.ToolStripMenuItem
+        Me.任务TToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator_0 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_9 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_10 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_修改任务 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_删除任务 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripMenuItem_38 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_39 = New System.Windows.Forms.ToolStripMenuItem
+        Me.导出任务OToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem18 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_42 = New System.Windows.Forms.ToolStripMenuItem
+        Me.加入任务定时器AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_35 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_36 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_37 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_11 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_12 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_13 = New System.Windows.Forms.ToolStripMenuItem
+        Me.开始采集GToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.暂停采集PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.停止采集SToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.视图VToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.显示工具栏TToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.显示状态栏ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_14 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_15 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_40 = New System.Windows.Forms.ToolStripMenuItem
+        Me.显示项目列表PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.显示任务列表TToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.显示方案列表LToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator11 = New System.Windows.Forms.ToolStripSeparator
@@ -70,43 +70,43 @@ Partial Class FrmMain
         Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripMenuItem15 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator13 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_41 = New System.Windows.Forms.ToolStripMenuItem
+        Me.正则表达式测试软件RToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_43 = New System.Windows.Forms.ToolStripMenuItem
+        Me.任务定时器ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator14 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_33 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_16 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_19 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_17 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_记事本 = New System.Windows.Forms.ToolStripMenuItem
+        Me.帮助HToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_在线帮助 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_意见反馈 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem14 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_18 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_下载最新版 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripSeparator
         Me.SoftReg_RToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_20 = New System.Windows.Forms.ToolStripMenuItem
+        Me.菜单_关于软件 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
-        Me.ToolStripButton_0 = New System.Windows.Forms.ToolStripButton
+        Me.新建任务 = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripButton_1 = New System.Windows.Forms.ToolStripButton
-        Me.ToolStripButton_2 = New System.Windows.Forms.ToolStripButton
-        Me.ToolStripButton_3 = New System.Windows.Forms.ToolStripButton
+        Me.开始 = New System.Windows.Forms.ToolStripButton
+        Me.暂停 = New System.Windows.Forms.ToolStripButton
+        Me.停止 = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripButton_4 = New System.Windows.Forms.ToolStripButton
-        Me.ToolStripButton_6 = New System.Windows.Forms.ToolStripButton
+        Me.选项 = New System.Windows.Forms.ToolStripButton
+        Me.工具_备忘 = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator10 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripButton9 = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator12 = New System.Windows.Forms.ToolStripSeparator
         Me.ToolStripButton10 = New System.Windows.Forms.ToolStripButton
         Me.SoftReg_ToolStripButton13 = New System.Windows.Forms.ToolStripButton
-        Me.ToolStripButton_5 = New System.Windows.Forms.ToolStripButton
+        Me.Tool关闭 = New System.Windows.Forms.ToolStripButton
         Me.SplitContainer1 = New System.Windows.Forms.SplitContainer
         Me.SplitContainer3 = New System.Windows.Forms.SplitContainer
         Me.TreeView = New System.Windows.Forms.TreeView
         Me.CMS_TreeView = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_21 = New System.Windows.Forms.ToolStripMenuItem
+        Me.添加项目AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_22 = New System.Windows.Forms.ToolStripMenuItem
+        Me.删除项目DToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.img_TreeView = New System.Windows.Forms.ImageList(Me.components)
         Me.WebBrowser1 = New System.Windows.Forms.WebBrowser
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip
@@ -121,26 +121,26 @@ Partial Class FrmMain
         Me.ColumnHeader_3 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader_5 = New System.Windows.Forms.ColumnHeader
         Me.CMS_ListView = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem_23 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_24 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_25 = New System.Windows.Forms.ToolStripMenuItem
+        Me.开始GToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.暂停PToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.停止SToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_26 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_27 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem_28 = New System.Windows.Forms.ToolStripMenuItem
+        Me.新建任务NToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.修改任务EToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.删除任务DToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.Img_ListView = New System.Windows.Forms.ImageList(Me.components)
         Me.TabControl = New System.Windows.Forms.TabControl
         Me.CMS_TabPage = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem_34 = New System.Windows.Forms.ToolStripMenuItem
+        Me.关闭任务ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TabPage1 = New System.Windows.Forms.TabPage
         Me.WebBrowser2 = New System.Windows.Forms.WebBrowser
         Me.Notifyicon = New System.Windows.Forms.NotifyIcon(Me.components)
         Me.CMS_Notifyicon = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem_29 = New System.Windows.Forms.ToolStripMenuItem
+        Me.显示程序ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_30 = New System.Windows.Forms.ToolStripMenuItem
+        Me.隐藏程序ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator
-        Me.ToolStripMenuItem_31 = New System.Windows.Forms.ToolStripMenuItem
+        Me.退出XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer_TaskTime = New System.Windows.Forms.Timer(Me.components)
         Me.StatusStrip1.SuspendLayout()
@@ -203,19 +203,19 @@ Partial Class FrmMain
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_0, Me.ToolStripMenuItem_4, Me.ToolStripMenuItem_8, Me.ToolStripMenuItem9, Me.ToolStripMenuItem_11, Me.ToolStripMenuItem6, Me.ToolStripMenuItem_16})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.文件FToolStripMenuItem, Me.项目PToolStripMenuItem, Me.任务TToolStripMenuItem, Me.ToolStripMenuItem9, Me.视图VToolStripMenuItem, Me.ToolStripMenuItem6, Me.帮助HToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(762, 25)
         Me.MenuStrip1.TabIndex = 5
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'ToolStripMenuItem_0
+        '文件FToolStripMenuItem
         '
-        Me.ToolStripMenuItem_0.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem8, Me.ToolStripMenuItem5, Me.ToolStripMenuItem13, Me.ToolStripMenuItem1, Me.ToolStripMenuItem_1, Me.ToolStripMenuItem_2, Me.ToolStripSeparator5, Me.ToolStripMenuItem_32, Me.ToolStripMenuItem2, Me.ToolStripMenuItem_3})
-        Me.ToolStripMenuItem_0.Name = "文件FToolStripMenuItem"
-        Me.ToolStripMenuItem_0.Size = New System.Drawing.Size(58, 21)
-        Me.ToolStripMenuItem_0.Text = "文件(&F)"
+        Me.文件FToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem8, Me.ToolStripMenuItem5, Me.ToolStripMenuItem13, Me.ToolStripMenuItem1, Me.ToolStripMenuItem_1, Me.ToolStripMenuItem_2, Me.ToolStripSeparator5, Me.菜单_隐藏界面, Me.ToolStripMenuItem2, Me.菜单_退出})
+        Me.文件FToolStripMenuItem.Name = "文件FToolStripMenuItem"
+        Me.文件FToolStripMenuItem.Size = New System.Drawing.Size(58, 21)
+        Me.文件FToolStripMenuItem.Text = "文件(&F)"
         '
         'ToolStripMenuItem8
         '
@@ -265,78 +265,78 @@ Partial Class FrmMain
         Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
         Me.ToolStripSeparator5.Size = New System.Drawing.Size(162, 6)
         '
-        'ToolStripMenuItem_32
+        '菜单_隐藏界面
         '
-        Me.ToolStripMenuItem_32.Image = My.Resources.Resources.folder_inbox
-        Me.ToolStripMenuItem_32.Name = "菜单_隐藏界面"
-        Me.ToolStripMenuItem_32.Size = New System.Drawing.Size(165, 22)
-        Me.ToolStripMenuItem_32.Text = "隐藏界面(&H)"
+        Me.菜单_隐藏界面.Image = My.Resources.Resources.folder_inbox
+        Me.菜单_隐藏界面.Name = "菜单_隐藏界面"
+        Me.菜单_隐藏界面.Size = New System.Drawing.Size(165, 22)
+        Me.菜单_隐藏界面.Text = "隐藏界面(&H)"
         '
         'ToolStripMenuItem2
         '
         Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
         Me.ToolStripMenuItem2.Size = New System.Drawing.Size(162, 6)
         '
-        'ToolStripMenuItem_3
+        '菜单_退出
         '
-        Me.ToolStripMenuItem_3.Image = My.Resources.Resources._exit
-        Me.ToolStripMenuItem_3.Name = "菜单_退出"
-        Me.ToolStripMenuItem_3.Size = New System.Drawing.Size(165, 22)
-        Me.ToolStripMenuItem_3.Text = "退 出(&X)..."
+        Me.菜单_退出.Image = My.Resources.Resources._exit
+        Me.菜单_退出.Name = "菜单_退出"
+        Me.菜单_退出.Size = New System.Drawing.Size(165, 22)
+        Me.菜单_退出.Text = "退 出(&X)..."
         '
-        'ToolStripMenuItem_4
+        '项目PToolStripMenuItem
         '
-        Me.ToolStripMenuItem_4.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_5, Me.ToolStripMenuItem_6, Me.ToolStripMenuItem_7})
-        Me.ToolStripMenuItem_4.Name = "项目PToolStripMenuItem"
-        Me.ToolStripMenuItem_4.Size = New System.Drawing.Size(60, 21)
-        Me.ToolStripMenuItem_4.Text = "分类(&C)"
+        Me.项目PToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.菜单_添加项目, Me.菜单_项目重命名, Me.菜单_删除项目})
+        Me.项目PToolStripMenuItem.Name = "项目PToolStripMenuItem"
+        Me.项目PToolStripMenuItem.Size = New System.Drawing.Size(60, 21)
+        Me.项目PToolStripMenuItem.Text = "分类(&C)"
         '
-        'ToolStripMenuItem_5
+        '菜单_添加项目
         '
-        Me.ToolStripMenuItem_5.Image = My.Resources.Resources.folder_new
-        Me.ToolStripMenuItem_5.Name = "菜单_添加项目"
-        Me.ToolStripMenuItem_5.Size = New System.Drawing.Size(141, 22)
-        Me.ToolStripMenuItem_5.Text = "添加分类(&A)"
+        Me.菜单_添加项目.Image = My.Resources.Resources.folder_new
+        Me.菜单_添加项目.Name = "菜单_添加项目"
+        Me.菜单_添加项目.Size = New System.Drawing.Size(141, 22)
+        Me.菜单_添加项目.Text = "添加分类(&A)"
         '
-        'ToolStripMenuItem_6
+        '菜单_项目重命名
         '
-        Me.ToolStripMenuItem_6.Image = My.Resources.Resources.folder_games
-        Me.ToolStripMenuItem_6.Name = "菜单_项目重命名"
-        Me.ToolStripMenuItem_6.Size = New System.Drawing.Size(141, 22)
-        Me.ToolStripMenuItem_6.Text = "修改分类(&R)"
+        Me.菜单_项目重命名.Image = My.Resources.Resources.folder_games
+        Me.菜单_项目重命名.Name = "菜单_项目重命名"
+        Me.菜单_项目重命名.Size = New System.Drawing.Size(141, 22)
+        Me.菜单_项目重命名.Text = "修改分类(&R)"
         '
-        'ToolStripMenuItem_7
+        '菜单_删除项目
         '
-        Me.ToolStripMenuItem_7.Image = My.Resources.Resources.cancel
-        Me.ToolStripMenuItem_7.Name = "菜单_删除项目"
-        Me.ToolStripMenuItem_7.Size = New System.Drawing.Size(141, 22)
-        Me.ToolStripMenuItem_7.Text = "删除分类(&D)"
+        Me.菜单_删除项目.Image = My.Resources.Resources.cancel
+        Me.菜单_删除项目.Name = "菜单_删除项目"
+        Me.菜单_删除项目.Size = New System.Drawing.Size(141, 22)
+        Me.菜单_删除项目.Text = "删除分类(&D)"
         '
-        'ToolStripMenuItem_8
+        '任务TToolStripMenuItem
         '
-        Me.ToolStripMenuItem_8.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator_0, Me.ToolStripMenuItem_9, Me.ToolStripMenuItem_10, Me.ToolStripSeparator2, Me.ToolStripMenuItem_38, Me.ToolStripMenuItem_39, Me.ToolStripMenuItem18, Me.ToolStripMenuItem_42})
-        Me.ToolStripMenuItem_8.Name = "任务TToolStripMenuItem"
-        Me.ToolStripMenuItem_8.Size = New System.Drawing.Size(56, 21)
-        Me.ToolStripMenuItem_8.Text = "任务(&I)"
+        Me.任务TToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSeparator_0, Me.菜单_修改任务, Me.菜单_删除任务, Me.ToolStripSeparator2, Me.ToolStripMenuItem_38, Me.导出任务OToolStripMenuItem, Me.ToolStripMenuItem18, Me.加入任务定时器AToolStripMenuItem})
+        Me.任务TToolStripMenuItem.Name = "任务TToolStripMenuItem"
+        Me.任务TToolStripMenuItem.Size = New System.Drawing.Size(56, 21)
+        Me.任务TToolStripMenuItem.Text = "任务(&I)"
         '
         'ToolStripSeparator_0
         '
         Me.ToolStripSeparator_0.Name = "菜单_新建任务"
         Me.ToolStripSeparator_0.Size = New System.Drawing.Size(173, 6)
         '
-        'ToolStripMenuItem_9
+        '菜单_修改任务
         '
-        Me.ToolStripMenuItem_9.Image = My.Resources.Resources.ico_edit
-        Me.ToolStripMenuItem_9.Name = "菜单_修改任务"
-        Me.ToolStripMenuItem_9.Size = New System.Drawing.Size(176, 22)
-        Me.ToolStripMenuItem_9.Text = "修改任务(&E)..."
+        Me.菜单_修改任务.Image = My.Resources.Resources.ico_edit
+        Me.菜单_修改任务.Name = "菜单_修改任务"
+        Me.菜单_修改任务.Size = New System.Drawing.Size(176, 22)
+        Me.菜单_修改任务.Text = "修改任务(&E)..."
         '
-        'ToolStripMenuItem_10
+        '菜单_删除任务
         '
-        Me.ToolStripMenuItem_10.Image = My.Resources.Resources.cancel
-        Me.ToolStripMenuItem_10.Name = "菜单_删除任务"
-        Me.ToolStripMenuItem_10.Size = New System.Drawing.Size(176, 22)
-        Me.ToolStripMenuItem_10.Text = "删除任务(&D)"
+        Me.菜单_删除任务.Image = My.Resources.Resources.cancel
+        Me.菜单_删除任务.Name = "菜单_删除任务"
+        Me.菜单_删除任务.Size = New System.Drawing.Size(176, 22)
+        Me.菜单_删除任务.Text = "删除任务(&D)"
         '
         'ToolStripSeparator2
         '
@@ -351,108 +351,108 @@ Partial Class FrmMain
         Me.ToolStripMenuItem_38.Text = "导入任务(&I)"
         Me.ToolStripMenuItem_38.Visible = False
         '
-        'ToolStripMenuItem_39
+        '导出任务OToolStripMenuItem
         '
-        Me.ToolStripMenuItem_39.Image = My.Resources.Resources.undo
-        Me.ToolStripMenuItem_39.Name = "导出任务OToolStripMenuItem"
-        Me.ToolStripMenuItem_39.Size = New System.Drawing.Size(176, 22)
-        Me.ToolStripMenuItem_39.Text = "导出任务(&O)"
-        Me.ToolStripMenuItem_39.Visible = False
+        Me.导出任务OToolStripMenuItem.Image = My.Resources.Resources.undo
+        Me.导出任务OToolStripMenuItem.Name = "导出任务OToolStripMenuItem"
+        Me.导出任务OToolStripMenuItem.Size = New System.Drawing.Size(176, 22)
+        Me.导出任务OToolStripMenuItem.Text = "导出任务(&O)"
+        Me.导出任务OToolStripMenuItem.Visible = False
         '
         'ToolStripMenuItem18
         '
         Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
         Me.ToolStripMenuItem18.Size = New System.Drawing.Size(173, 6)
         '
-        'ToolStripMenuItem_42
+        '加入任务定时器AToolStripMenuItem
         '
-        Me.ToolStripMenuItem_42.Image = My.Resources.Resources.move_f
-        Me.ToolStripMenuItem_42.Name = "加入任务定时器AToolStripMenuItem"
-        Me.ToolStripMenuItem_42.Size = New System.Drawing.Size(176, 22)
-        Me.ToolStripMenuItem_42.Text = "加入任务定时器(&A)"
+        Me.加入任务定时器AToolStripMenuItem.Image = My.Resources.Resources.move_f
+        Me.加入任务定时器AToolStripMenuItem.Name = "加入任务定时器AToolStripMenuItem"
+        Me.加入任务定时器AToolStripMenuItem.Size = New System.Drawing.Size(176, 22)
+        Me.加入任务定时器AToolStripMenuItem.Text = "加入任务定时器(&A)"
         '
         'ToolStripMenuItem9
         '
-        Me.ToolStripMenuItem9.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_35, Me.ToolStripMenuItem_36, Me.ToolStripMenuItem_37})
+        Me.ToolStripMenuItem9.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.开始采集GToolStripMenuItem, Me.暂停采集PToolStripMenuItem, Me.停止采集SToolStripMenuItem})
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
         Me.ToolStripMenuItem9.Size = New System.Drawing.Size(61, 21)
         Me.ToolStripMenuItem9.Text = "采集(&G)"
         '
-        'ToolStripMenuItem_35
+        '开始采集GToolStripMenuItem
         '
-        Me.ToolStripMenuItem_35.Image = My.Resources.Resources.player_play
-        Me.ToolStripMenuItem_35.Name = "开始采集GToolStripMenuItem"
-        Me.ToolStripMenuItem_35.Size = New System.Drawing.Size(141, 22)
-        Me.ToolStripMenuItem_35.Text = "开始采集(&G)"
+        Me.开始采集GToolStripMenuItem.Image = My.Resources.Resources.player_play
+        Me.开始采集GToolStripMenuItem.Name = "开始采集GToolStripMenuItem"
+        Me.开始采集GToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
+        Me.开始采集GToolStripMenuItem.Text = "开始采集(&G)"
         '
-        'ToolStripMenuItem_36
+        '暂停采集PToolStripMenuItem
         '
-        Me.ToolStripMenuItem_36.Image = My.Resources.Resources.player_pause
-        Me.ToolStripMenuItem_36.Name = "暂停采集PToolStripMenuItem"
-        Me.ToolStripMenuItem_36.Size = New System.Drawing.Size(141, 22)
-        Me.ToolStripMenuItem_36.Text = "暂停采集(&P)"
+        Me.暂停采集PToolStripMenuItem.Image = My.Resources.Resources.player_pause
+        Me.暂停采集PToolStripMenuItem.Name = "暂停采集PToolStripMenuItem"
+        Me.暂停采集PToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
+        Me.暂停采集PToolStripMenuItem.Text = "暂停采集(&P)"
         '
-        'ToolStripMenuItem_37
+        '停止采集SToolStripMenuItem
         '
-        Me.ToolStripMenuItem_37.Image = My.Resources.Resources.player_stop
-        Me.ToolStripMenuItem_37.Name = "停止采集SToolStripMenuItem"
-        Me.ToolStripMenuItem_37.Size = New System.Drawing.Size(141, 22)
-        Me.ToolStripMenuItem_37.Text = "停止采集(&S)"
+        Me.停止采集SToolStripMenuItem.Image = My.Resources.Resources.player_stop
+        Me.停止采集SToolStripMenuItem.Name = "停止采集SToolStripMenuItem"
+        Me.停止采集SToolStripMenuItem.Size = New System.Drawing.Size(141, 22)
+        Me.停止采集SToolStripMenuItem.Text = "停止采集(&S)"
         '
-        'ToolStripMenuItem_11
+        '视图VToolStripMenuItem
         '
-        Me.ToolStripMenuItem_11.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_12, Me.ToolStripMenuItem_13, Me.ToolStripMenuItem3, Me.ToolStripMenuItem_14, Me.ToolStripMenuItem_15, Me.ToolStripMenuItem_40})
-        Me.ToolStripMenuItem_11.Name = "视图VToolStripMenuItem"
-        Me.ToolStripMenuItem_11.Size = New System.Drawing.Size(60, 21)
-        Me.ToolStripMenuItem_11.Text = "视图(&V)"
+        Me.视图VToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.显示工具栏TToolStripMenuItem, Me.显示状态栏ToolStripMenuItem, Me.ToolStripMenuItem3, Me.显示项目列表PToolStripMenuItem, Me.显示任务列表TToolStripMenuItem, Me.显示方案列表LToolStripMenuItem})
+        Me.视图VToolStripMenuItem.Name = "视图VToolStripMenuItem"
+        Me.视图VToolStripMenuItem.Size = New System.Drawing.Size(60, 21)
+        Me.视图VToolStripMenuItem.Text = "视图(&V)"
         '
-        'ToolStripMenuItem_12
+        '显示工具栏TToolStripMenuItem
         '
-        Me.ToolStripMenuItem_12.Checked = True
-        Me.ToolStripMenuItem_12.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToolStripMenuItem_12.Name = "显示工具栏TToolStripMenuItem"
-        Me.ToolStripMenuItem_12.Size = New System.Drawing.Size(163, 22)
-        Me.ToolStripMenuItem_12.Text = "显示工具栏(&T)"
+        Me.显示工具栏TToolStripMenuItem.Checked = True
+        Me.显示工具栏TToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.显示工具栏TToolStripMenuItem.Name = "显示工具栏TToolStripMenuItem"
+        Me.显示工具栏TToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.显示工具栏TToolStripMenuItem.Text = "显示工具栏(&T)"
         '
-        'ToolStripMenuItem_13
+        '显示状态栏ToolStripMenuItem
         '
-        Me.ToolStripMenuItem_13.Checked = True
-        Me.ToolStripMenuItem_13.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToolStripMenuItem_13.Name = "显示状态栏ToolStripMenuItem"
-        Me.ToolStripMenuItem_13.Size = New System.Drawing.Size(163, 22)
-        Me.ToolStripMenuItem_13.Text = "显示状态栏(&S)"
+        Me.显示状态栏ToolStripMenuItem.Checked = True
+        Me.显示状态栏ToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.显示状态栏ToolStripMenuItem.Name = "显示状态栏ToolStripMenuItem"
+        Me.显示状态栏ToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.显示状态栏ToolStripMenuItem.Text = "显示状态栏(&S)"
         '
         'ToolStripMenuItem3
         '
         Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
         Me.ToolStripMenuItem3.Size = New System.Drawing.Size(160, 6)
         '
-        'ToolStripMenuItem_14
+        '显示项目列表PToolStripMenuItem
         '
-        Me.ToolStripMenuItem_14.Checked = True
-        Me.ToolStripMenuItem_14.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToolStripMenuItem_14.Name = "显示项目列表PToolStripMenuItem"
-        Me.ToolStripMenuItem_14.Size = New System.Drawing.Size(163, 22)
-        Me.ToolStripMenuItem_14.Text = "显示左侧列表(&P)"
+        Me.显示项目列表PToolStripMenuItem.Checked = True
+        Me.显示项目列表PToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.显示项目列表PToolStripMenuItem.Name = "显示项目列表PToolStripMenuItem"
+        Me.显示项目列表PToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.显示项目列表PToolStripMenuItem.Text = "显示左侧列表(&P)"
         '
-        'ToolStripMenuItem_15
+        '显示任务列表TToolStripMenuItem
         '
-        Me.ToolStripMenuItem_15.Checked = True
-        Me.ToolStripMenuItem_15.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToolStripMenuItem_15.Name = "显示任务列表TToolStripMenuItem"
-        Me.ToolStripMenuItem_15.Size = New System.Drawing.Size(163, 22)
-        Me.ToolStripMenuItem_15.Text = "显示任务列表(&T)"
+        Me.显示任务列表TToolStripMenuItem.Checked = True
+        Me.显示任务列表TToolStripMenuItem.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.显示任务列表TToolStripMenuItem.Name = "显示任务列表TToolStripMenuItem"
+        Me.显示任务列表TToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.显示任务列表TToolStripMenuItem.Text = "显示任务列表(&T)"
         '
-        'ToolStripMenuItem_40
+        '显示方案列表LToolStripMenuItem
         '
-        Me.ToolStripMenuItem_40.Name = "显示方案列表LToolStripMenuItem"
-        Me.ToolStripMenuItem_40.Size = New System.Drawing.Size(163, 22)
-        Me.ToolStripMenuItem_40.Text = "显示方案列表(&L)"
-        Me.ToolStripMenuItem_40.Visible = False
+        Me.显示方案列表LToolStripMenuItem.Name = "显示方案列表LToolStripMenuItem"
+        Me.显示方案列表LToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
+        Me.显示方案列表LToolStripMenuItem.Text = "显示方案列表(&L)"
+        Me.显示方案列表LToolStripMenuItem.Visible = False
         '
         'ToolStripMenuItem6
         '
-        Me.ToolStripMenuItem6.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem7, Me.ToolStripSeparator11, Me.ToolStripMenuItem16, Me.ToolStripSeparator9, Me.ToolStripMenuItem15, Me.ToolStripSeparator13, Me.ToolStripMenuItem_41, Me.ToolStripSeparator3, Me.ToolStripMenuItem_43, Me.ToolStripSeparator14, Me.ToolStripMenuItem_33})
+        Me.ToolStripMenuItem6.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem7, Me.ToolStripSeparator11, Me.ToolStripMenuItem16, Me.ToolStripSeparator9, Me.ToolStripMenuItem15, Me.ToolStripSeparator13, Me.正则表达式测试软件RToolStripMenuItem, Me.ToolStripSeparator3, Me.任务定时器ToolStripMenuItem, Me.ToolStripSeparator14, Me.菜单_记事本})
         Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
         Me.ToolStripMenuItem6.Size = New System.Drawing.Size(59, 21)
         Me.ToolStripMenuItem6.Text = "工具(&T)"
@@ -493,57 +493,57 @@ Partial Class FrmMain
         Me.ToolStripSeparator13.Name = "ToolStripSeparator13"
         Me.ToolStripSeparator13.Size = New System.Drawing.Size(206, 6)
         '
-        'ToolStripMenuItem_41
+        '正则表达式测试软件RToolStripMenuItem
         '
-        Me.ToolStripMenuItem_41.Image = My.Resources.Resources.application_xp_terminal
-        Me.ToolStripMenuItem_41.Name = "正则表达式测试软件RToolStripMenuItem"
-        Me.ToolStripMenuItem_41.Size = New System.Drawing.Size(209, 22)
-        Me.ToolStripMenuItem_41.Text = "正则表达式测试软件(&R)..."
+        Me.正则表达式测试软件RToolStripMenuItem.Image = My.Resources.Resources.application_xp_terminal
+        Me.正则表达式测试软件RToolStripMenuItem.Name = "正则表达式测试软件RToolStripMenuItem"
+        Me.正则表达式测试软件RToolStripMenuItem.Size = New System.Drawing.Size(209, 22)
+        Me.正则表达式测试软件RToolStripMenuItem.Text = "正则表达式测试软件(&R)..."
         '
         'ToolStripSeparator3
         '
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(206, 6)
         '
-        'ToolStripMenuItem_43
+        '任务定时器ToolStripMenuItem
         '
-        Me.ToolStripMenuItem_43.Name = "任务定时器ToolStripMenuItem"
-        Me.ToolStripMenuItem_43.Size = New System.Drawing.Size(209, 22)
-        Me.ToolStripMenuItem_43.Text = "任务定时器(&T)"
+        Me.任务定时器ToolStripMenuItem.Name = "任务定时器ToolStripMenuItem"
+        Me.任务定时器ToolStripMenuItem.Size = New System.Drawing.Size(209, 22)
+        Me.任务定时器ToolStripMenuItem.Text = "任务定时器(&T)"
         '
         'ToolStripSeparator14
         '
         Me.ToolStripSeparator14.Name = "ToolStripSeparator14"
         Me.ToolStripSeparator14.Size = New System.Drawing.Size(206, 6)
         '
-        'ToolStripMenuItem_33
+        '菜单_记事本
         '
-        Me.ToolStripMenuItem_33.Image = My.Resources.Resources.kate
-        Me.ToolStripMenuItem_33.Name = "菜单_记事本"
-        Me.ToolStripMenuItem_33.Size = New System.Drawing.Size(209, 22)
-        Me.ToolStripMenuItem_33.Text = "备忘记事本(&T)..."
+        Me.菜单_记事本.Image = My.Resources.Resources.kate
+        Me.菜单_记事本.Name = "菜单_记事本"
+        Me.菜单_记事本.Size = New System.Drawing.Size(209, 22)
+        Me.菜单_记事本.Text = "备忘记事本(&T)..."
         '
-        'ToolStripMenuItem_16
+        '帮助HToolStripMenuItem
         '
-        Me.ToolStripMenuItem_16.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_19, Me.ToolStripMenuItem_17, Me.ToolStripMenuItem14, Me.ToolStripMenuItem_18, Me.ToolStripMenuItem4, Me.SoftReg_RToolStripMenuItem, Me.ToolStripMenuItem_20})
-        Me.ToolStripMenuItem_16.Name = "帮助HToolStripMenuItem"
-        Me.ToolStripMenuItem_16.Size = New System.Drawing.Size(61, 21)
-        Me.ToolStripMenuItem_16.Text = "帮助(&H)"
+        Me.帮助HToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.菜单_在线帮助, Me.菜单_意见反馈, Me.ToolStripMenuItem14, Me.菜单_下载最新版, Me.ToolStripMenuItem4, Me.SoftReg_RToolStripMenuItem, Me.菜单_关于软件})
+        Me.帮助HToolStripMenuItem.Name = "帮助HToolStripMenuItem"
+        Me.帮助HToolStripMenuItem.Size = New System.Drawing.Size(61, 21)
+        Me.帮助HToolStripMenuItem.Text = "帮助(&H)"
         '
-        'ToolStripMenuItem_19
+        '菜单_在线帮助
         '
-        Me.ToolStripMenuItem_19.Image = My.Resources.Resources.help1
-        Me.ToolStripMenuItem_19.Name = "菜单_在线帮助"
-        Me.ToolStripMenuItem_19.ShortcutKeys = System.Windows.Forms.Keys.F1
-        Me.ToolStripMenuItem_19.Size = New System.Drawing.Size(165, 22)
-        Me.ToolStripMenuItem_19.Text = "在线帮助(&H)"
+        Me.菜单_在线帮助.Image = My.Resources.Resources.help1
+        Me.菜单_在线帮助.Name = "菜单_在线帮助"
+        Me.菜单_在线帮助.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.菜单_在线帮助.Size = New System.Drawing.Size(165, 22)
+        Me.菜单_在线帮助.Text = "在线帮助(&H)"
         '
-        'ToolStripMenuItem_17
+        '菜单_意见反馈
         '
-        Me.ToolStripMenuItem_17.Image = My.Resources.Resources.ico_edit
-        Me.ToolStripMenuItem_17.Name = "菜单_意见反馈"
-        Me.ToolStripMenuItem_17.Size = New System.Drawing.Size(165, 22)
-        Me.ToolStripMenuItem_17.Text = "意见反馈(&F)..."
+        Me.菜单_意见反馈.Image = My.Resources.Resources.ico_edit
+        Me.菜单_意见反馈.Name = "菜单_意见反馈"
+        Me.菜单_意见反馈.Size = New System.Drawing.Size(165, 22)
+        Me.菜单_意见反馈.Text = "意见反馈(&F)..."
         '
         'ToolStripMenuItem14
         '
@@ -553,12 +553,12 @@ Partial Class FrmMain
         Me.ToolStripMenuItem14.Text = "采集方案下载(&D)"
         Me.ToolStripMenuItem14.Visible = False
         '
-        'ToolStripMenuItem_18
+        '菜单_下载最新版
         '
-        Me.ToolStripMenuItem_18.Image = My.Resources.Resources.www
-        Me.ToolStripMenuItem_18.Name = "菜单_下载最新版"
-        Me.ToolStripMenuItem_18.Size = New System.Drawing.Size(165, 22)
-        Me.ToolStripMenuItem_18.Text = "检查更新(&U)"
+        Me.菜单_下载最新版.Image = My.Resources.Resources.www
+        Me.菜单_下载最新版.Name = "菜单_下载最新版"
+        Me.菜单_下载最新版.Size = New System.Drawing.Size(165, 22)
+        Me.菜单_下载最新版.Text = "检查更新(&U)"
         '
         'ToolStripMenuItem4
         '
@@ -572,80 +572,80 @@ Partial Class FrmMain
         Me.SoftReg_RToolStripMenuItem.Size = New System.Drawing.Size(165, 22)
         Me.SoftReg_RToolStripMenuItem.Text = "软件注册(&R)"
         '
-        'ToolStripMenuItem_20
+        '菜单_关于软件
         '
-        Me.ToolStripMenuItem_20.Image = My.Resources.Resources.kopete
-        Me.ToolStripMenuItem_20.Name = "菜单_关于软件"
-        Me.ToolStripMenuItem_20.Size = New System.Drawing.Size(165, 22)
-        Me.ToolStripMenuItem_20.Text = "关于软件(&A)"
+        Me.菜单_关于软件.Image = My.Resources.Resources.kopete
+        Me.菜单_关于软件.Name = "菜单_关于软件"
+        Me.菜单_关于软件.Size = New System.Drawing.Size(165, 22)
+        Me.菜单_关于软件.Text = "关于软件(&A)"
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_0, Me.ToolStripSeparator1, Me.ToolStripButton_1, Me.ToolStripButton_2, Me.ToolStripButton_3, Me.ToolStripSeparator8, Me.ToolStripButton_4, Me.ToolStripButton_6, Me.ToolStripSeparator10, Me.ToolStripButton9, Me.ToolStripSeparator12, Me.ToolStripButton10, Me.SoftReg_ToolStripButton13, Me.ToolStripButton_5})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.新建任务, Me.ToolStripSeparator1, Me.开始, Me.暂停, Me.停止, Me.ToolStripSeparator8, Me.选项, Me.工具_备忘, Me.ToolStripSeparator10, Me.ToolStripButton9, Me.ToolStripSeparator12, Me.ToolStripButton10, Me.SoftReg_ToolStripButton13, Me.Tool关闭})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 25)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(762, 25)
         Me.ToolStrip1.TabIndex = 6
         Me.ToolStrip1.Text = "工具栏"
         '
-        'ToolStripButton_0
+        '新建任务
         '
-        Me.ToolStripButton_0.Image = My.Resources.Resources.icon_new
-        Me.ToolStripButton_0.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_0.Name = "新建任务"
-        Me.ToolStripButton_0.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_0.Text = "新建"
-        Me.ToolStripButton_0.ToolTipText = "新建一个任务"
+        Me.新建任务.Image = My.Resources.Resources.icon_new
+        Me.新建任务.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.新建任务.Name = "新建任务"
+        Me.新建任务.Size = New System.Drawing.Size(52, 22)
+        Me.新建任务.Text = "新建"
+        Me.新建任务.ToolTipText = "新建一个任务"
         '
         'ToolStripSeparator1
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolStripButton_1
+        '开始
         '
-        Me.ToolStripButton_1.Image = My.Resources.Resources.player_play
-        Me.ToolStripButton_1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_1.Name = "开始"
-        Me.ToolStripButton_1.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_1.Text = "开始"
+        Me.开始.Image = My.Resources.Resources.player_play
+        Me.开始.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.开始.Name = "开始"
+        Me.开始.Size = New System.Drawing.Size(52, 22)
+        Me.开始.Text = "开始"
         '
-        'ToolStripButton_2
+        '暂停
         '
-        Me.ToolStripButton_2.Image = My.Resources.Resources.player_pause
-        Me.ToolStripButton_2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_2.Name = "暂停"
-        Me.ToolStripButton_2.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_2.Text = "暂停"
+        Me.暂停.Image = My.Resources.Resources.player_pause
+        Me.暂停.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.暂停.Name = "暂停"
+        Me.暂停.Size = New System.Drawing.Size(52, 22)
+        Me.暂停.Text = "暂停"
         '
-        'ToolStripButton_3
+        '停止
         '
-        Me.ToolStripButton_3.Image = My.Resources.Resources.player_stop
-        Me.ToolStripButton_3.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_3.Name = "停止"
-        Me.ToolStripButton_3.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_3.Text = "停止"
+        Me.停止.Image = My.Resources.Resources.player_stop
+        Me.停止.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.停止.Name = "停止"
+        Me.停止.Size = New System.Drawing.Size(52, 22)
+        Me.停止.Text = "停止"
         '
         'ToolStripSeparator8
         '
         Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
         Me.ToolStripSeparator8.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolStripButton_4
+        '选项
         '
-        Me.ToolStripButton_4.Image = My.Resources.Resources.wizard
-        Me.ToolStripButton_4.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_4.Name = "选项"
-        Me.ToolStripButton_4.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_4.Text = "选项"
+        Me.选项.Image = My.Resources.Resources.wizard
+        Me.选项.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.选项.Name = "选项"
+        Me.选项.Size = New System.Drawing.Size(52, 22)
+        Me.选项.Text = "选项"
         '
-        'ToolStripButton_6
+        '工具_备忘
         '
-        Me.ToolStripButton_6.Image = My.Resources.Resources.kate
-        Me.ToolStripButton_6.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_6.Name = "工具_备忘"
-        Me.ToolStripButton_6.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_6.Text = "备忘"
+        Me.工具_备忘.Image = My.Resources.Resources.kate
+        Me.工具_备忘.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.工具_备忘.Name = "工具_备忘"
+        Me.工具_备忘.Size = New System.Drawing.Size(52, 22)
+        Me.工具_备忘.Text = "备忘"
         '
         'ToolStripSeparator10
         '
@@ -682,13 +682,13 @@ Partial Class FrmMain
         Me.SoftReg_ToolStripButton13.Text = "注册"
         Me.SoftReg_ToolStripButton13.ToolTipText = "软件登记注册"
         '
-        'ToolStripButton_5
+        'Tool关闭
         '
-        Me.ToolStripButton_5.Image = My.Resources.Resources._exit
-        Me.ToolStripButton_5.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton_5.Name = "Tool关闭"
-        Me.ToolStripButton_5.Size = New System.Drawing.Size(52, 22)
-        Me.ToolStripButton_5.Text = "关闭"
+        Me.Tool关闭.Image = My.Resources.Resources._exit
+        Me.Tool关闭.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.Tool关闭.Name = "Tool关闭"
+        Me.Tool关闭.Size = New System.Drawing.Size(52, 22)
+        Me.Tool关闭.Text = "关闭"
         '
         'SplitContainer1
         '
@@ -745,7 +745,7 @@ Partial Class FrmMain
         '
         'CMS_TreeView
         '
-        Me.CMS_TreeView.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem11, Me.ToolStripSeparator4, Me.ToolStripMenuItem_21, Me.ToolStripMenuItem10, Me.ToolStripMenuItem_22})
+        Me.CMS_TreeView.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem11, Me.ToolStripSeparator4, Me.添加项目AToolStripMenuItem, Me.ToolStripMenuItem10, Me.删除项目DToolStripMenuItem1})
         Me.CMS_TreeView.Name = "CMS_TreeView"
         Me.CMS_TreeView.Size = New System.Drawing.Size(155, 98)
         '
@@ -761,12 +761,12 @@ Partial Class FrmMain
         Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
         Me.ToolStripSeparator4.Size = New System.Drawing.Size(151, 6)
         '
-        'ToolStripMenuItem_21
+        '添加项目AToolStripMenuItem
         '
-        Me.ToolStripMenuItem_21.Image = My.Resources.Resources.folder_new
-        Me.ToolStripMenuItem_21.Name = "添加项目AToolStripMenuItem"
-        Me.ToolStripMenuItem_21.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_21.Text = "添加分类(&A)..."
+        Me.添加项目AToolStripMenuItem.Image = My.Resources.Resources.folder_new
+        Me.添加项目AToolStripMenuItem.Name = "添加项目AToolStripMenuItem"
+        Me.添加项目AToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.添加项目AToolStripMenuItem.Text = "添加分类(&A)..."
         '
         'ToolStripMenuItem10
         '
@@ -775,12 +775,12 @@ Partial Class FrmMain
         Me.ToolStripMenuItem10.Size = New System.Drawing.Size(154, 22)
         Me.ToolStripMenuItem10.Text = "修改分类(&E)..."
         '
-        'ToolStripMenuItem_22
+        '删除项目DToolStripMenuItem1
         '
-        Me.ToolStripMenuItem_22.Image = My.Resources.Resources.cancel
-        Me.ToolStripMenuItem_22.Name = "删除项目DToolStripMenuItem1"
-        Me.ToolStripMenuItem_22.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_22.Text = "删除分类(&D)"
+        Me.删除项目DToolStripMenuItem1.Image = My.Resources.Resources.cancel
+        Me.删除项目DToolStripMenuItem1.Name = "删除项目DToolStripMenuItem1"
+        Me.删除项目DToolStripMenuItem1.Size = New System.Drawing.Size(154, 22)
+        Me.删除项目DToolStripMenuItem1.Text = "删除分类(&D)"
         '
         'img_TreeView
         '
@@ -898,56 +898,56 @@ Partial Class FrmMain
         '
         'CMS_ListView
         '
-        Me.CMS_ListView.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_23, Me.ToolStripMenuItem_24, Me.ToolStripMenuItem_25, Me.ToolStripMenuItem12, Me.ToolStripMenuItem_26, Me.ToolStripMenuItem_27, Me.ToolStripMenuItem_28})
+        Me.CMS_ListView.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.开始GToolStripMenuItem, Me.暂停PToolStripMenuItem, Me.停止SToolStripMenuItem, Me.ToolStripMenuItem12, Me.新建任务NToolStripMenuItem1, Me.修改任务EToolStripMenuItem1, Me.删除任务DToolStripMenuItem1})
         Me.CMS_ListView.Name = "CMS_ListView"
         Me.CMS_ListView.Size = New System.Drawing.Size(155, 142)
         '
-        'ToolStripMenuItem_23
+        '开始GToolStripMenuItem
         '
-        Me.ToolStripMenuItem_23.Image = My.Resources.Resources.player_play
-        Me.ToolStripMenuItem_23.Name = "开始GToolStripMenuItem"
-        Me.ToolStripMenuItem_23.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_23.Text = "开始(&G)"
+        Me.开始GToolStripMenuItem.Image = My.Resources.Resources.player_play
+        Me.开始GToolStripMenuItem.Name = "开始GToolStripMenuItem"
+        Me.开始GToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.开始GToolStripMenuItem.Text = "开始(&G)"
         '
-        'ToolStripMenuItem_24
+        '暂停PToolStripMenuItem
         '
-        Me.ToolStripMenuItem_24.Image = My.Resources.Resources.player_pause
-        Me.ToolStripMenuItem_24.Name = "暂停PToolStripMenuItem"
-        Me.ToolStripMenuItem_24.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_24.Text = "暂停(&P)"
+        Me.暂停PToolStripMenuItem.Image = My.Resources.Resources.player_pause
+        Me.暂停PToolStripMenuItem.Name = "暂停PToolStripMenuItem"
+        Me.暂停PToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.暂停PToolStripMenuItem.Text = "暂停(&P)"
         '
-        'ToolStripMenuItem_25
+        '停止SToolStripMenuItem
         '
-        Me.ToolStripMenuItem_25.Image = My.Resources.Resources.player_stop
-        Me.ToolStripMenuItem_25.Name = "停止SToolStripMenuItem"
-        Me.ToolStripMenuItem_25.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_25.Text = "停止(&S)"
+        Me.停止SToolStripMenuItem.Image = My.Resources.Resources.player_stop
+        Me.停止SToolStripMenuItem.Name = "停止SToolStripMenuItem"
+        Me.停止SToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.停止SToolStripMenuItem.Text = "停止(&S)"
         '
         'ToolStripMenuItem12
         '
         Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
         Me.ToolStripMenuItem12.Size = New System.Drawing.Size(151, 6)
         '
-        'ToolStripMenuItem_26
+        '新建任务NToolStripMenuItem1
         '
-        Me.ToolStripMenuItem_26.Image = My.Resources.Resources.icon_new
-        Me.ToolStripMenuItem_26.Name = "新建任务NToolStripMenuItem1"
-        Me.ToolStripMenuItem_26.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_26.Text = "新建任务(&N)..."
+        Me.新建任务NToolStripMenuItem1.Image = My.Resources.Resources.icon_new
+        Me.新建任务NToolStripMenuItem1.Name = "新建任务NToolStripMenuItem1"
+        Me.新建任务NToolStripMenuItem1.Size = New System.Drawing.Size(154, 22)
+        Me.新建任务NToolStripMenuItem1.Text = "新建任务(&N)..."
         '
-        'ToolStripMenuItem_27
+        '修改任务EToolStripMenuItem1
         '
-        Me.ToolStripMenuItem_27.Image = My.Resources.Resources.ico_edit
-        Me.ToolStripMenuItem_27.Name = "修改任务EToolStripMenuItem1"
-        Me.ToolStripMenuItem_27.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_27.Text = "修改任务(&E)..."
+        Me.修改任务EToolStripMenuItem1.Image = My.Resources.Resources.ico_edit
+        Me.修改任务EToolStripMenuItem1.Name = "修改任务EToolStripMenuItem1"
+        Me.修改任务EToolStripMenuItem1.Size = New System.Drawing.Size(154, 22)
+        Me.修改任务EToolStripMenuItem1.Text = "修改任务(&E)..."
         '
-        'ToolStripMenuItem_28
+        '删除任务DToolStripMenuItem1
         '
-        Me.ToolStripMenuItem_28.Image = My.Resources.Resources.cancel
-        Me.ToolStripMenuItem_28.Name = "删除任务DToolStripMenuItem1"
-        Me.ToolStripMenuItem_28.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_28.Text = "删除任务(&D)"
+        Me.删除任务DToolStripMenuItem1.Image = My.Resources.Resources.cancel
+        Me.删除任务DToolStripMenuItem1.Name = "删除任务DToolStripMenuItem1"
+        Me.删除任务DToolStripMenuItem1.Size = New System.Drawing.Size(154, 22)
+        Me.删除任务DToolStripMenuItem1.Text = "删除任务(&D)"
         '
         'Img_ListView
         '
@@ -976,16 +976,16 @@ Partial Class FrmMain
         '
         'CMS_TabPage
         '
-        Me.CMS_TabPage.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_34})
+        Me.CMS_TabPage.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.关闭任务ToolStripMenuItem})
         Me.CMS_TabPage.Name = "CMS_TabPage"
         Me.CMS_TabPage.Size = New System.Drawing.Size(149, 26)
         '
-        'ToolStripMenuItem_34
+        '关闭任务ToolStripMenuItem
         '
-        Me.ToolStripMenuItem_34.Image = My.Resources.Resources.tab_remove
-        Me.ToolStripMenuItem_34.Name = "关闭任务ToolStripMenuItem"
-        Me.ToolStripMenuItem_34.Size = New System.Drawing.Size(148, 22)
-        Me.ToolStripMenuItem_34.Text = "关闭任务区(&C)"
+        Me.关闭任务ToolStripMenuItem.Image = My.Resources.Resources.tab_remove
+        Me.关闭任务ToolStripMenuItem.Name = "关闭任务ToolStripMenuItem"
+        Me.关闭任务ToolStripMenuItem.Size = New System.Drawing.Size(148, 22)
+        Me.关闭任务ToolStripMenuItem.Text = "关闭任务区(&C)"
         '
         'TabPage1
         '
@@ -1016,40 +1016,40 @@ Partial Class FrmMain
         '
         'CMS_Notifyicon
         '
-        Me.CMS_Notifyicon.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem_29, Me.ToolStripSeparator6, Me.ToolStripMenuItem_30, Me.ToolStripSeparator7, Me.ToolStripMenuItem_31})
+        Me.CMS_Notifyicon.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.显示程序ToolStripMenuItem, Me.ToolStripSeparator6, Me.隐藏程序ToolStripMenuItem, Me.ToolStripSeparator7, Me.退出XToolStripMenuItem})
         Me.CMS_Notifyicon.Name = "CMS_Notifyicon"
         Me.CMS_Notifyicon.Size = New System.Drawing.Size(155, 82)
         '
-        'ToolStripMenuItem_29
+        '显示程序ToolStripMenuItem
         '
-        Me.ToolStripMenuItem_29.Image = My.Resources.Resources.kopete
-        Me.ToolStripMenuItem_29.Name = "显示程序ToolStripMenuItem"
-        Me.ToolStripMenuItem_29.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_29.Text = "显示界面(&V)..."
+        Me.显示程序ToolStripMenuItem.Image = My.Resources.Resources.kopete
+        Me.显示程序ToolStripMenuItem.Name = "显示程序ToolStripMenuItem"
+        Me.显示程序ToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.显示程序ToolStripMenuItem.Text = "显示界面(&V)..."
         '
         'ToolStripSeparator6
         '
         Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
         Me.ToolStripSeparator6.Size = New System.Drawing.Size(151, 6)
         '
-        'ToolStripMenuItem_30
+        '隐藏程序ToolStripMenuItem
         '
-        Me.ToolStripMenuItem_30.Image = My.Resources.Resources.folder_inbox
-        Me.ToolStripMenuItem_30.Name = "隐藏程序ToolStripMenuItem"
-        Me.ToolStripMenuItem_30.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_30.Text = "隐藏界面(&H)"
+        Me.隐藏程序ToolStripMenuItem.Image = My.Resources.Resources.folder_inbox
+        Me.隐藏程序ToolStripMenuItem.Name = "隐藏程序ToolStripMenuItem"
+        Me.隐藏程序ToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.隐藏程序ToolStripMenuItem.Text = "隐藏界面(&H)"
         '
         'ToolStripSeparator7
         '
         Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
         Me.ToolStripSeparator7.Size = New System.Drawing.Size(151, 6)
         '
-        'ToolStripMenuItem_31
+        '退出XToolStripMenuItem
         '
-        Me.ToolStripMenuItem_31.Image = My.Resources.Resources._exit
-        Me.ToolStripMenuItem_31.Name = "退出XToolStripMenuItem"
-        Me.ToolStripMenuItem_31.Size = New System.Drawing.Size(154, 22)
-        Me.ToolStripMenuItem_31.Text = "退 出(&X)..."
+        Me.退出XToolStripMenuItem.Image = My.Resources.Resources._exit
+        Me.退出XToolStripMenuItem.Name = "退出XToolStripMenuItem"
+        Me.退出XToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.退出XToolStripMenuItem.Text = "退 出(&X)..."
         '
         'Timer1
         '
@@ -1105,7 +1105,7 @@ Partial Class FrmMain
     End Sub
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents ToolStripMenuItem_0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 文件FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
     Friend WithEvents ColumnHeader_0 As System.Windows.Forms.ColumnHeader
@@ -1116,33 +1116,33 @@ Partial Class FrmMain
     Friend WithEvents ToolStripMenuItem_1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem_2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem_3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_5 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_7 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_8 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_退出 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 项目PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_添加项目 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_项目重命名 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_删除项目 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 任务TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_修改任务 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_删除任务 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 视图VToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 显示工具栏TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 显示状态栏ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem_14 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_16 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_17 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_18 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_19 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 显示项目列表PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 显示任务列表TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 帮助HToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_意见反馈 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_下载最新版 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_在线帮助 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton_0 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 新建任务 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton_1 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton_2 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ToolStripButton_3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 开始 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 暂停 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 停止 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_关于软件 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ColumnHeader_1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader_2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader_3 As System.Windows.Forms.ColumnHeader
@@ -1152,53 +1152,53 @@ Partial Class FrmMain
     Public WithEvents Img_ListView As System.Windows.Forms.ImageList
     Friend WithEvents TxtBar As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents CMS_TreeView As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem_21 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 添加项目AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 删除项目DToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CMS_ListView As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem_23 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_24 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 开始GToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 暂停PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 停止SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem_26 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_27 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 新建任务NToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 修改任务EToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 删除任务DToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Notifyicon As System.Windows.Forms.NotifyIcon
     Friend WithEvents CMS_Notifyicon As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem_29 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_30 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_31 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_32 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 显示程序ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 隐藏程序ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 退出XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_隐藏界面 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton_4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 选项 As System.Windows.Forms.ToolStripButton
     Private WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
-    Friend WithEvents ToolStripMenuItem_33 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 菜单_记事本 As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents TabControl As System.Windows.Forms.TabControl
     Public WithEvents ListView_Task As System.Windows.Forms.ListView
     Friend WithEvents CMS_TabPage As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem_34 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripButton_5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 关闭任务ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tool关闭 As System.Windows.Forms.ToolStripButton
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton_6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents 工具_备忘 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_35 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_36 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_37 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 开始采集GToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 暂停采集PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 停止采集SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem_38 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_39 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 导出任务OToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TxtUser As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents Txt_LoginTime As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents TxtTaskInfo As System.Windows.Forms.ToolStripStatusLabel
@@ -1208,9 +1208,9 @@ Partial Class FrmMain
     Friend WithEvents ToolStripButton12 As System.Windows.Forms.ToolStripButton
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ToolStripMenuItem_40 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 显示方案列表LToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_41 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 正则表达式测试软件RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
@@ -1220,8 +1220,8 @@ Partial Class FrmMain
     Friend WithEvents SoftReg_RToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator_0 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem_42 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem_43 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 加入任务定时器AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 任务定时器ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Timer_TaskTime As System.Windows.Forms.Timer
 

@@ -416,61 +416,61 @@ Public Class FrmMain
         WebBrowser1.Navigate(Application.StartupPath & "\TaskList.htm")      '显示任务列表网页        
         WebBrowser2.Navigate("http://www.dalvabex.example/renvonor/changelog.htm")  '显示版本信息
         LoadTree()                 '加载任务分类到TreeView
-        ' This panel holds WebBrowser1 and starts hidden. ToolStripMenuItem_40 and
+        ' This panel holds WebBrowser1 and starts hidden. 显示方案列表LToolStripMenuItem and
         ' ToolStripButton12 toggle it.
         SplitContainer3.Panel2Collapsed = True    '隐藏在线下载面板
     End Sub
-    Private Sub ToolStripMenuItem_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_3.Click
+    Private Sub 菜单_退出_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_退出.Click
         Me.Close()
     End Sub
 
-    Private Sub ToolStripMenuItem_31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_31.Click
+    Private Sub 退出XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 退出XToolStripMenuItem.Click
         Me.Close()
     End Sub
-    Private Sub ToolStripMenuItem_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_5.Click
+    Private Sub 菜单_添加项目_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_添加项目.Click
         ItemDo("additem")
     End Sub
-    Private Sub ToolStripMenuItem_21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_21.Click
+    Private Sub 添加项目AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 添加项目AToolStripMenuItem.Click
         ItemDo("additem")
     End Sub
-    Private Sub ToolStripMenuItem_7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_7.Click
+    Private Sub 菜单_删除项目_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_删除项目.Click
         DelItem()
     End Sub
-    Private Sub ToolStripMenuItem_22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_22.Click
+    Private Sub 删除项目DToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除项目DToolStripMenuItem1.Click
         DelItem()
     End Sub
-    Private Sub ToolStripMenuItem_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_6.Click
+    Private Sub 菜单_项目重命名_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_项目重命名.Click
         ItemDo("edititem")
     End Sub
     Private Sub ToolStripMenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem10.Click
         ItemDo("edititem")
     End Sub
-    Private Sub ToolStripMenuItem_28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_28.Click
+    Private Sub 删除任务DToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除任务DToolStripMenuItem1.Click
         DelTask()
     End Sub
-    Private Sub ToolStripMenuItem_10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_10.Click
+    Private Sub 菜单_删除任务_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_删除任务.Click
         DelTask()
     End Sub
     Private Sub ToolStripSeparator_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripSeparator_0.Click
         FrmTaskAdd.Show()
     End Sub
-    Private Sub ToolStripMenuItem_26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_26.Click
+    Private Sub 新建任务NToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新建任务NToolStripMenuItem1.Click
         FrmTaskAdd.Show()
     End Sub
     Private Sub ToolStripMenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem11.Click
         FrmTaskAdd.Show()
     End Sub
-    Private Sub ToolStripButton_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_0.Click
+    Private Sub 新建任务_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 新建任务.Click
         FrmTaskAdd.Show()
     End Sub
-    Private Sub ToolStripMenuItem_30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_30.Click
+    Private Sub 隐藏程序ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 隐藏程序ToolStripMenuItem.Click
         Me.Hide()
     End Sub
     ''' <summary>
     ''' The tray icon is shown so the hidden window can be brought back by double-click or the tray
     ''' menu.
     ''' </summary>
-    Private Sub ToolStripMenuItem_32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_32.Click
+    Private Sub 菜单_隐藏界面_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_隐藏界面.Click
         Me.Hide()
         Notifyicon.Visible = True
     End Sub
@@ -483,52 +483,52 @@ Public Class FrmMain
             Notifyicon.Visible = True
         End If
     End Sub
-    Private Sub ToolStripMenuItem_29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_29.Click
+    Private Sub 显示程序ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示程序ToolStripMenuItem.Click
         Me.WindowState = FormWindowState.Maximized
         Me.Show()
     End Sub
     '视图菜单部分
-    Private Sub ToolStripMenuItem_12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_12.Click
+    Private Sub 显示工具栏TToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示工具栏TToolStripMenuItem.Click
         ' The visibility and the check mark are flipped separately. They stay in step only because
         ' both start True in the designer.
         ToolStrip1.Visible = Not (ToolStrip1.Visible)     '显示隐藏工具栏
-        ToolStripMenuItem_12.Checked = Not (ToolStripMenuItem_12.Checked)
+        显示工具栏TToolStripMenuItem.Checked = Not (显示工具栏TToolStripMenuItem.Checked)
     End Sub
-    Private Sub ToolStripMenuItem_13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_13.Click
+    Private Sub 显示状态栏ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示状态栏ToolStripMenuItem.Click
         StatusStrip1.Visible = Not (StatusStrip1.Visible)
-        ToolStripMenuItem_13.Checked = Not (ToolStripMenuItem_13.Checked)
+        显示状态栏ToolStripMenuItem.Checked = Not (显示状态栏ToolStripMenuItem.Checked)
     End Sub
-    Private Sub ToolStripMenuItem_14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_14.Click
-        ToolStripMenuItem_14.Checked = Not (ToolStripMenuItem_14.Checked)
+    Private Sub 显示项目列表PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示项目列表PToolStripMenuItem.Click
+        显示项目列表PToolStripMenuItem.Checked = Not (显示项目列表PToolStripMenuItem.Checked)
         SplitContainer1.Panel1Collapsed = Not (SplitContainer1.Panel1Collapsed)
     End Sub
-    Private Sub ToolStripMenuItem_15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_15.Click
-        ToolStripMenuItem_15.Checked = Not (ToolStripMenuItem_15.Checked)
+    Private Sub 显示任务列表TToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示任务列表TToolStripMenuItem.Click
+        显示任务列表TToolStripMenuItem.Checked = Not (显示任务列表TToolStripMenuItem.Checked)
         SplitContainer2.Panel1Collapsed = Not (SplitContainer2.Panel1Collapsed)
     End Sub
-    Private Sub ToolStripMenuItem_33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_33.Click
+    Private Sub 菜单_记事本_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_记事本.Click
         txtbw()
     End Sub
-    Private Sub ToolStripButton_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_1.Click
+    Private Sub 开始_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 开始.Click
         StartGet()
     End Sub
-    Private Sub ToolStripButton_3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_3.Click
+    Private Sub 停止_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 停止.Click
         StopGet()
     End Sub
     '在任务区
-    Private Sub ToolStripMenuItem_23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_23.Click
+    Private Sub 开始GToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 开始GToolStripMenuItem.Click
         StartGet()
     End Sub
-    Private Sub ToolStripMenuItem_25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_25.Click
+    Private Sub 停止SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 停止SToolStripMenuItem.Click
         StopGet()
     End Sub
-    Private Sub ToolStripMenuItem_34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_34.Click
+    Private Sub 关闭任务ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关闭任务ToolStripMenuItem.Click
         TabPageClose()
     End Sub
-    Private Sub ToolStripButton_2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_2.Click
+    Private Sub 暂停_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 暂停.Click
         PauseGet()
     End Sub
-    Private Sub ToolStripMenuItem_24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_24.Click
+    Private Sub 暂停PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 暂停PToolStripMenuItem.Click
         PauseGet()
     End Sub
     ''' <summary>
@@ -544,26 +544,26 @@ Public Class FrmMain
             End If
         Next
     End Sub
-    Private Sub ToolStripMenuItem_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 项目PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         FrmSystem.Show()
     End Sub
-    Private Sub ToolStripButton_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_4.Click
+    Private Sub 选项_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 选项.Click
         FrmSystem.Show()
     End Sub
     Private Sub Notifyicon_MouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Notifyicon.MouseDoubleClick
         Me.WindowState = FormWindowState.Maximized
         Me.Show()
     End Sub
-    Private Sub ToolStripButton_5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_5.Click
+    Private Sub Tool关闭_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tool关闭.Click
         Me.Close()
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         SetProcessWorkingSetSize()
     End Sub
-    Private Sub ToolStripMenuItem_27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_27.Click
+    Private Sub 修改任务EToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 修改任务EToolStripMenuItem1.Click
         EditTask()
     End Sub
-    Private Sub ToolStripMenuItem_9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_9.Click
+    Private Sub 菜单_修改任务_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_修改任务.Click
         EditTask()
     End Sub
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
@@ -571,10 +571,10 @@ Public Class FrmMain
         Welcome.Show()
         Me.Hide()
     End Sub
-    Private Sub ToolStripButton_6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton_6.Click
+    Private Sub 工具_备忘_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 工具_备忘.Click
         txtbw()
     End Sub
-    Private Sub ToolStripMenuItem_19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_19.Click
+    Private Sub 菜单_在线帮助_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_在线帮助.Click
         ' Process.Start on a URL fails when no default browser is set, which is the case this
         ' message covers.
         Try
@@ -583,17 +583,17 @@ Public Class FrmMain
             MessageBox.Show("未指定默认浏览器！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
-    Private Sub ToolStripMenuItem_17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_17.Click
+    Private Sub 菜单_意见反馈_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_意见反馈.Click
         Try
             Process.Start("http://bbs.dalvabex.example/")
         Catch
             MessageBox.Show("未指定默认浏览器！", "提示", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
-    Private Sub ToolStripMenuItem_18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_18.Click
+    Private Sub 菜单_下载最新版_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_下载最新版.Click
         Process.Start(Application.StartupPath & "\AutoUpdate.exe")
     End Sub
-    Private Sub ToolStripMenuItem_20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_20.Click
+    Private Sub 菜单_关于软件_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 菜单_关于软件.Click
         FrmAbout.Show()
     End Sub
     Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
@@ -630,13 +630,13 @@ Public Class FrmMain
         MessageBox.Show("请在打开的网站中注册用户后，即可登录软件。", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Process.Start("http://www.dalvabex.example/UserReg.asp")
     End Sub
-    Private Sub ToolStripMenuItem_35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_35.Click
+    Private Sub 开始采集GToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 开始采集GToolStripMenuItem.Click
         StartGet()
     End Sub
-    Private Sub ToolStripMenuItem_36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_36.Click
+    Private Sub 暂停采集PToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 暂停采集PToolStripMenuItem.Click
         PauseGet()
     End Sub
-    Private Sub ToolStripMenuItem_37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_37.Click
+    Private Sub 停止采集SToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 停止采集SToolStripMenuItem.Click
         StopGet()
     End Sub
     Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
@@ -644,19 +644,19 @@ Public Class FrmMain
         MessageBox.Show("请在打开的网页中输入登录帐户和密码，进入用户中心修改。", "提示", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Process.Start("http://www.dalvabex.example/users.htm")
     End Sub
-    Private Sub ToolStripMenuItem_40_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_40.Click
-        ToolStripMenuItem_40.Checked = Not (ToolStripMenuItem_40.Checked)
+    Private Sub 显示方案列表LToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 显示方案列表LToolStripMenuItem.Click
+        显示方案列表LToolStripMenuItem.Checked = Not (显示方案列表LToolStripMenuItem.Checked)
         SplitContainer3.Panel2Collapsed = Not (SplitContainer3.Panel2Collapsed)
     End Sub
     Private Sub ToolStripButton12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton12.Click
-        ToolStripMenuItem_40.Checked = Not (ToolStripMenuItem_40.Checked)
+        显示方案列表LToolStripMenuItem.Checked = Not (显示方案列表LToolStripMenuItem.Checked)
         SplitContainer3.Panel2Collapsed = Not (SplitContainer3.Panel2Collapsed)
     End Sub
     Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
         On Error Resume Next
         Process.Start("http://www.dalvabex.example/bbs/index.asp?boardid=11&topicmode=1")
     End Sub
-    Private Sub ToolStripMenuItem_41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_41.Click
+    Private Sub 正则表达式测试软件RToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 正则表达式测试软件RToolStripMenuItem.Click
         RunRegxeTools()
     End Sub
     Private Sub ToolStripMenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
@@ -679,12 +679,12 @@ Public Class FrmMain
         FrmReg.Owner = Me
     End Sub
     '---------------------------------------------------------------定时采集
-    Private Sub ToolStripMenuItem_43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_43.Click
+    Private Sub 任务定时器ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 任务定时器ToolStripMenuItem.Click
         FrmTime.Show()
         FrmTime.Owner = Me
     End Sub
 
-    Private Sub ToolStripMenuItem_42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_42.Click
+    Private Sub 加入任务定时器AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 加入任务定时器AToolStripMenuItem.Click
         If ListView_Task.SelectedItems.Count = 0 Then Exit Sub
         FrmTime.Show()
         FrmTime.Owner = Me

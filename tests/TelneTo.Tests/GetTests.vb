@@ -152,7 +152,7 @@ Public Class GetTests
     ''' <summary>Starts the task with the toolbar's start button; with wait, until its run has ended.</summary>
     Private Function Start(name As String, Optional wait As Boolean = True) As FrmGet
         Dim row As ListViewItem = SelectRow(name)
-        Main.ToolStripButton_1.PerformClick()
+        Main.开始.PerformClick()
         Dim tab As TabPage = Main.TabControl.TabPages.Cast(Of TabPage).Last(Function(t) t.Tag = row.Tag)
         If wait Then WaitFor(Function() Not Main.Task_Hashtable.ContainsKey(row.Tag))
         Return tab.Controls.OfType(Of FrmGet).First
@@ -209,7 +209,7 @@ Public Class GetTests
         Dim tab As TabPage = g.Parent
         Main.TabControl.SelectedTab = tab
         g.ListBox_Log.Focus()
-        Main.ToolStripMenuItem_34.PerformClick()
+        Main.关闭任务ToolStripMenuItem.PerformClick()
         Assert.IsFalse(Main.IsDisposed Or Main.TabControl.TabPages.Contains(tab))
         Assert.IsEmpty(Shown)
     End Sub
@@ -319,7 +319,7 @@ Public Class GetTests
         Dim g As FrmGet = Start("gt_pause", False)
         Dim row As ListViewItem = SelectRow("gt_pause")
         WaitFor(Function() CInt(g.L_InfoNum.Text) >= 2)
-        Main.ToolStripButton_2.PerformClick()
+        Main.暂停.PerformClick()
         Assert.AreEqual("2", TaskValue("gt_pause", "TaskState"))
         WaitFor(Function() g.L_State.Text = "暂停")
         Dim held As Integer = Requests.Count
@@ -327,7 +327,7 @@ Public Class GetTests
         WaitFor(Function() Now > until)
         Assert.AreEqual(held, Requests.Count)
         SelectRow("gt_pause")
-        Main.ToolStripButton_1.PerformClick()
+        Main.开始.PerformClick()
         WaitFor(Function() Requests.Count >= held + 2)
         Assert.AreEqual(1, Main.TabControl.TabPages.Cast(Of TabPage).Count(Function(t) t.Tag = row.Tag))
         RuningTaskNum = 1
@@ -336,7 +336,7 @@ Public Class GetTests
         Dim w As FrmGet = Start("gt_wait", False)
         WaitFor(Function() w.L_State.Text = "等待中")
         SelectRow("gt_pause")
-        Main.ToolStripButton_3.PerformClick()
+        Main.停止.PerformClick()
         WaitFor(Function() g.L_State.Text = "停止")
         WaitFor(Function() w.L_State.Text = "完成")
         RuningTaskNum = 0

@@ -126,7 +126,7 @@ Public Class OptionsTests
         Finally
             Mod_File.LoadConfig()
             main.Notifyicon.Visible = False
-            main.ToolStripMenuItem_29.PerformClick()
+            main.显示程序ToolStripMenuItem.PerformClick()
         End Try
     End Sub
 
@@ -136,7 +136,7 @@ Public Class OptionsTests
         Dim log As String = AppPath("ToolStandIn.log")
         IO.File.Delete(log)
         ResetBoxes()
-        main.ToolStripMenuItem_41.PerformClick()
+        main.正则表达式测试软件RToolStripMenuItem.PerformClick()
         WaitFor(Function() IO.File.Exists(log) AndAlso IO.File.ReadAllText(log) <> "")
         Assert.AreEqual("RegExSetup.exe", IO.File.ReadAllText(log).Trim())
         ' Mono runs the tool as "mono <path>"; its command line names the path the code started.
@@ -165,7 +165,7 @@ Public Class OptionsTests
         Dim memo As String = AppPath("Files\Mode\备忘录.txt")
         IO.File.Delete(memo)
         ResetBoxes()
-        TelneTo.My.MyProject.Forms.FrmMain.ToolStripMenuItem_33.PerformClick()
+        TelneTo.My.MyProject.Forms.FrmMain.菜单_记事本.PerformClick()
         Assert.IsTrue(IO.File.Exists(memo))
         Assert.IsEmpty(Shown)
         IO.File.Delete(memo)
@@ -182,14 +182,14 @@ Public Class OptionsTests
             main.Task_Hashtable.Add(task, "OptionsExit")
             main.Notifyicon.Visible = True
             ResetBoxes(DialogResult.Cancel)
-            main.ToolStripButton_5.PerformClick()
+            main.Tool关闭.PerformClick()
             Assert.AreEqual({"提示: 还有任务在运行,强行退出不保存任务进度。"}, Shown.ToArray())
             Assert.IsTrue(main.Visible)
             Assert.IsFalse(splash.IsDisposed)
             StringAssert.Contains("<TaskState>1<", IO.File.ReadAllText(task))
 
             ResetBoxes(DialogResult.OK)
-            main.ToolStripButton_5.PerformClick()
+            main.Tool关闭.PerformClick()
             Assert.AreEqual(1, Shown.Count)
             Assert.IsTrue(main.IsDisposed)
             Assert.IsFalse(main.Notifyicon.Visible)

@@ -28,7 +28,7 @@ Public Class TaskTests
     Private Shared Function NewCategory(ByVal name As String) As TreeNode
         Dim m As FrmMain = Main()
         m.TreeView.SelectedNode = FindNode(m.TreeView.Nodes, "分类目录")
-        m.ToolStripMenuItem_5.PerformClick()
+        m.菜单_添加项目.PerformClick()
         TelneTo.My.MyProject.Forms.FrmItem.textbox_ItemName.Text = name
         TelneTo.My.MyProject.Forms.FrmItem.Button1.PerformClick()
         Return FindNode(m.TreeView.Nodes, name)
@@ -42,7 +42,7 @@ Public Class TaskTests
 
     ''' <summary>A task made through 新建任务 and FrmTaskAdd's OK: one page row, two rules, one field.</summary>
     Private Shared Function NewTask(ByVal name As String, ByVal category As String) As String
-        Main().ToolStripMenuItem_26.PerformClick()
+        Main().新建任务NToolStripMenuItem1.PerformClick()
         Dim f As FrmTaskAdd = TelneTo.My.MyProject.Forms.FrmTaskAdd
         f.TreeView_ItemPath.SelectedNode = FindNode(f.TreeView_ItemPath.Nodes, category)
         f.TaskName.Text = name
@@ -98,17 +98,17 @@ Public Class TaskTests
         Dim node As TreeNode = NewCategory("T分类甲")
         Assert.IsTrue(IO.Directory.Exists(AppPath("TaskList\T分类甲")))
         m.TreeView.SelectedNode = node
-        m.ToolStripMenuItem_21.PerformClick()
+        m.添加项目AToolStripMenuItem.PerformClick()
         TelneTo.My.MyProject.Forms.FrmItem.textbox_ItemName.Text = "T子类"
         TelneTo.My.MyProject.Forms.FrmItem.Button1.PerformClick()
         Assert.IsTrue(IO.Directory.Exists(AppPath("TaskList\T分类甲\T子类")))
         m.TreeView.SelectedNode = node
-        m.ToolStripMenuItem_6.PerformClick()
+        m.菜单_项目重命名.PerformClick()
         TelneTo.My.MyProject.Forms.FrmItem.textbox_ItemName.Text = "T分类乙"
         TelneTo.My.MyProject.Forms.FrmItem.Button1.PerformClick()
         Assert.AreEqual("T分类乙", node.Text)
         Assert.IsTrue(IO.Directory.Exists(AppPath("TaskList\T分类乙\T子类")))
-        m.ToolStripMenuItem_7.PerformClick()
+        m.菜单_删除项目.PerformClick()
         Assert.IsFalse(IO.Directory.Exists(AppPath("TaskList\T分类乙")))
         Assert.IsNull(FindNode(m.TreeView.Nodes, "T分类乙"))
         Assert.AreEqual(1, Shown.Count)
@@ -150,7 +150,7 @@ Public Class TaskTests
         Dim oldPath As String = NewTask("T移动", "T甲")
         m.TreeView.SelectedNode = FindNode(m.TreeView.Nodes, "T甲")
         Row("T移动").Selected = True
-        m.ToolStripMenuItem_27.PerformClick()
+        m.修改任务EToolStripMenuItem1.PerformClick()
         Dim f As FrmTaskAdd = TelneTo.My.MyProject.Forms.FrmTaskAdd
         f.TaskRemark.Text = "改过"
         f.TreeView_ItemPath.SelectedNode = FindNode(f.TreeView_ItemPath.Nodes, "T乙")
@@ -170,7 +170,7 @@ Public Class TaskTests
         Dim pathB As String = NewTask("T改名乙", "T改名")
         Dim before As String = IO.File.ReadAllText(pathB)
         Row("T改名甲").Selected = True
-        m.ToolStripMenuItem_27.PerformClick()
+        m.修改任务EToolStripMenuItem1.PerformClick()
         Dim f As FrmTaskAdd = TelneTo.My.MyProject.Forms.FrmTaskAdd
         f.TreeView_ItemPath.SelectedNode = FindNode(f.TreeView_ItemPath.Nodes, "T改名")
         f.TaskName.Text = "T改名乙"
@@ -193,7 +193,7 @@ Public Class TaskTests
         m.TreeView.SelectedNode = NewCategory("T删")
         Dim path As String = NewTask("T删任务", "T删")
         Row("T删任务").Selected = True
-        m.ToolStripMenuItem_28.PerformClick()
+        m.删除任务DToolStripMenuItem1.PerformClick()
         Assert.IsFalse(IO.File.Exists(path))
         Assert.IsNull(Row("T删任务"))
     End Sub

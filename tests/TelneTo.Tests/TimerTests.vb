@@ -98,14 +98,14 @@ Public Class TimerTests
     ''' <summary>The program's own stop: the toolbar's 停止 with the task's row selected.</summary>
     Private Sub StopTask(path As String)
         SelectRow(path)
-        Main.ToolStripButton_3.PerformClick()
+        Main.停止.PerformClick()
     End Sub
 
     ''' <summary>Puts the tasks on the timer by 加入任务定时器, sets the schedule, and presses OK.</summary>
     Private Sub Schedule(due As Date, oneByOne As Boolean, shutDown As Boolean, startTimer As Boolean, ParamArray paths() As String)
         For Each path As String In paths
             SelectRow(path)
-            Main.ToolStripMenuItem_42.PerformClick()
+            Main.加入任务定时器AToolStripMenuItem.PerformClick()
         Next
         Dim f As FrmTime = TelneTo.My.MyProject.Forms.FrmTime
         Dim wasOn As Boolean = Main.Timer_TaskTime.Enabled
@@ -154,7 +154,7 @@ Public Class TimerTests
         Dim doc As New XmlDocument
         doc.Load(AppPath("TaskTimesList.xml"))
         Assert.AreEqual({PathA, PathB}, doc.SelectNodes("Root/Task/TaskFilePath").Cast(Of XmlNode).Select(Function(n) n.InnerText).ToArray())
-        Main.ToolStripMenuItem_43.PerformClick()
+        Main.任务定时器ToolStripMenuItem.PerformClick()
         Dim f As FrmTime = TelneTo.My.MyProject.Forms.FrmTime
         Assert.AreEqual({"定时任务A", "定时任务B"}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray())
         Assert.AreEqual({PathA, PathB}, f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Tag).ToArray())
@@ -173,7 +173,7 @@ Public Class TimerTests
     Public Sub SaveWithoutTheScheduleFileSaysSoAndKeepsTheFormOpen()
         IO.File.Delete(AppPath("TaskTimesList.xml"))
         SelectRow(PathA)
-        Main.ToolStripMenuItem_42.PerformClick()
+        Main.加入任务定时器AToolStripMenuItem.PerformClick()
         Dim f As FrmTime = TelneTo.My.MyProject.Forms.FrmTime
         ResetBoxes()
         f.Button2.PerformClick()
